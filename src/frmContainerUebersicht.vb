@@ -1,0 +1,66 @@
+''' <summary>
+''' The job overview: lists the open moves of table Container in the column layout of
+''' My.Settings.SpaltenDaten.
+''' </summary>
+Public Class frmContainerUebersicht
+
+    ''' <summary>
+    ''' True while the overview shows demo data; a move saved then is not marked done.
+    ''' </summary>
+    Public Shared demodaten As Boolean = False
+
+    Private Sub frmContainerUebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Lade_Liste()
+    End Sub
+
+    Public Sub Lade_Liste()
+        Using Datenbank As New SQLite.clsSqLite
+            Dim ds As DataSet = Datenbank.FillDatasetWithQueryWithParameters(
+                "SELECT ID, FremdID, Referenz, Reeder, ifnull(ContainerID, '') || ' / ' || ifnull(ContainerTyp, '') AS Container, ContainerTyp, " &
+                "ifnull(PlatzVon, '') || ' / ' || ifnull(Reeder, '') AS Stellplatz, PlatzNach, " &
+                "case when Wiegen = 'True' then 'JA' else 'Nein' end AS Wiegen, GewichtSoll, Kennzeichen, Kunde, Memo, " &
+                "case when Gefahrgut = 'True' then 'JA' else '' end AS Gefahrgut, ErledigtBis " &
+                "FROM Container WHERE Erledigt = 'False' ORDER BY ID " & If(My.Settings.Sortierung.Trim.ToUpper = "ASC", "ASC", "DESC"), Nothing)
+            Spalten_Anpassen()
+            dtgStacker.DataSource = ds.Tables(0)
+        End Using
+        Termine_Markieren()
+    End Sub
+
+    ''' <summary>
+    ''' Titles, visibility, widths and order from the saved layout; an empty layout is the default
+    ''' one of clsSpalten.init.
+    ''' </summary>
+    Private Sub Spalten_Anpassen()
+        Dim Layout As New clsSpalten
+        Layout.Deserialize(My.Settings.SpaltenDaten)
+        If Layout.Spalten.Count = 0 Then Layout.init()
+        ' The grid's columns are put in again in the layout's order, the others behind them.
+        Dim Reihenfolge As New List(Of DataGridViewColumn)
+        For Each Spalte In Layout.Spalten
+            If dtgStacker.Columns.Contains(Spalte.SpaltenName) Then
+                Dim Column As DataGridViewColumn = dtgStacker.Columns(Spalte.SpaltenName)
+                Column.HeaderText = Spalte.Titel
+                Column.Visible = Spalte.Visible
+                If Spalte.Width > 0 Then Column.Width = Spalte.Width
+                Reihenfolge.Add(Column)
+            End If
+        Next
+        Reihenfolge.AddRange(dtgStacker.Columns.Cast(Of DataGridViewColumn).Except(Reihenfolge).ToList)
+        dtgStacker.Columns.Clear()
+        dtgStacker.Columns.AddRange(Reihenfolge.ToArray)
+        colGefahrgut.Visible = My.Settings.GefahrgutSpalteAnzeigen
+    End Sub
+
+    ''' <summary>
+    ''' Jobs due within ErledigtBisMinuten minutes, or overdue, are marked.
+    ''' </summary>
+    Private Sub Termine_Markieren()
+        For Each Zeile As DataGridViewRow In dtgStacker.Rows
+            Dim Termin As Object = CType(Zeile.DataBoundItem, DataRowView)("ErledigtBis")
+            If Not IsDBNull(Termin) AndAlso CDate(Termin) < clsHelpers.getDate().AddMinutes(My.Settings.ErledigtBisMinuten) Then
+                Zeile.DefaultCellStyle.BackColor = Color.Orange
+            End If
+        Next
+    End Sub
+End Class

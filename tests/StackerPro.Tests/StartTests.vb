@@ -1,0 +1,47 @@
+Imports System.Threading
+Imports Microsoft.Data.Sqlite
+
+Public Class StartTests
+
+    ''' <summary>
+    ''' The program started as a user starts it, from a folder of its own: the database is created
+    ''' and migrated, the start is recorded and, with no licence file, the licence dialog opens.
+    ''' </summary>
+    <Fact>
+    Public Sub Start_migriert_die_Datenbank_und_oeffnet_den_Lizenzdialog()
+        Dim Ordner = Path.Combine(Path.GetTempPath(), "StackerProStart" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
+        Next
+        Dim Programm = Process.Start(New ProcessStartInfo("mono", "StackerPro.exe") With {.WorkingDirectory = Ordner, .UseShellExecute = False})
+        Try
+            Dim Bis = Now.AddSeconds(60)
+            Do Until Fenster_offen("Lizenz") OrElse Now > Bis
+                Thread.Sleep(500)
+            Loop
+            Assert.True(Fenster_offen("Lizenz"))
+            Assert.False(Programm.HasExited)
+            Using Verbindung As New SqliteConnection("Data Source=" & Path.Combine(Ordner, "StackerPro.db"))
+                Verbindung.Open()
+                Dim Befehl = Verbindung.CreateCommand()
+                Befehl.CommandText = "SELECT count(*) FROM Startup_Protokoll"
+                Assert.Equal(1L, Befehl.ExecuteScalar())
+                Befehl.CommandText = "SELECT count(*) FROM pragma_table_info('Container') WHERE name IN ('Memo', 'ErledigtBis', 'Gefahrgut')"
+                Assert.Equal(3L, Befehl.ExecuteScalar())
+                Befehl.CommandText = "SELECT count(*) FROM sqlite_master WHERE name IN ('Container_Backup', 'Stellplaetze', 'ZielAendernRegEx', 'Stellplaetze_Nicht_Erlaubt', 'CONTAINER_Zugewiesen')"
+                Assert.Equal(5L, Befehl.ExecuteScalar())
+            End Using
+        Finally
+            Programm.Kill()
+            SqliteConnection.ClearAllPools()
+        End Try
+    End Sub
+
+    Private Function Fenster_offen(sTitel As String) As Boolean
+        Dim Abfrage = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Ausgabe = Abfrage.StandardOutput.ReadToEnd()
+        Abfrage.WaitForExit()
+        Return Ausgabe.Contains("""" & sTitel & """")
+    End Function
+End Class
