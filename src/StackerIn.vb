@@ -131,6 +131,7 @@ Public Class StackerIn : Inherits Container
             End If
             myParam.Add("@Kennzeichen", Me.Kennzeichen)
             myParam.Add("@ErledigtBis", Me.ErledigtBis)
+            myParam.Add("@Gefahrgut", If(Me.Gefahrgut, "True", "False"))
 
             ' Delete and insert run in one transaction, so a repeated FremdID replaces the old
             ' row; with Loeschen True only the delete runs.
@@ -141,6 +142,8 @@ Public Class StackerIn : Inherits Container
                 ' ContainerID fills both ContainerID and ContainerID_Original, so both start with
                 ' the same value.
                 SQL.ExecuteInsertWithParameter("INSERT INTO Container (FremdID, Referenz, Reeder, PlatzVon, ContainerID, ContainerID_Original, ContainerTyp, PlatzNach, Wiegen, GewichtSoll, Erledigt, DatumErledigt, Kennzeichen, Memo, Checkergebnis, Kunde, ISO_Code, AnAusliefeurng, ErledigtBis) VALUES (@FremdID, @Referenz, @Reeder, @PlatzVon, @ContainerID, @ContainerID, @ContainerTyp, @PlatzNach, @Wiegen, @GewichtSoll, 'False', Null, @Kennzeichen, @Memo, @Checkergebnis, @Kunde, @ISOCode, @AnAusliefeurng, @ErledigtBis);", myParam)
+                ' Gefahrgut is read by the overview and the container picker.
+                SQL.ExecuteWithParametersWithoutDatareader("UPDATE Container SET Gefahrgut = @Gefahrgut WHERE FremdID = @FremdID", myParam)
             End If
 
             ' Errors on the backup table are caught, so the Container change is still committed.

@@ -24,10 +24,15 @@ Public Module clsHelpers
     End Function
 
     ''' <summary>
-    ''' The current time.
+    ''' How far the time server is ahead of the local clock (clsNTP).
+    ''' </summary>
+    Public NTPAbweichung As TimeSpan = TimeSpan.Zero
+
+    ''' <summary>
+    ''' The current time, corrected by the time server.
     ''' </summary>
     Public Function getDate() As Date
-        Return Now
+        Return Now.Add(NTPAbweichung)
     End Function
 
     Public Function GetLocalIn() As String

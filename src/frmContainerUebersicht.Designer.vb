@@ -33,6 +33,7 @@ Partial Class frmContainerUebersicht
         Me.colBemerkung = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colGefahrgut = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.pnlButtons = New System.Windows.Forms.FlowLayoutPanel()
+        Me.pgbDateien = New System.Windows.Forms.ProgressBar()
         CType(Me.dtgStacker, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -172,6 +173,15 @@ Partial Class frmContainerUebersicht
         Me.pnlButtons.Size = New System.Drawing.Size(1008, 78)
         Me.pnlButtons.TabIndex = 1
         '
+        'pgbDateien
+        '
+        Me.pgbDateien.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pgbDateien.Name = "pgbDateien"
+        Me.pgbDateien.Size = New System.Drawing.Size(1008, 23)
+        Me.pgbDateien.Step = 1
+        Me.pgbDateien.TabIndex = 2
+        Me.pgbDateien.Visible = False
+        '
         'frmContainerUebersicht
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -179,6 +189,7 @@ Partial Class frmContainerUebersicht
         Me.ClientSize = New System.Drawing.Size(1008, 729)
         Me.Controls.Add(Me.dtgStacker)
         Me.Controls.Add(Me.pnlButtons)
+        Me.Controls.Add(Me.pgbDateien)
         Me.KeyPreview = True
         Me.Name = "frmContainerUebersicht"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -203,4 +214,5 @@ Partial Class frmContainerUebersicht
     Friend WithEvents colBemerkung As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colGefahrgut As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents pnlButtons As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pgbDateien As System.Windows.Forms.ProgressBar
 End Class

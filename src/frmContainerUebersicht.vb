@@ -9,9 +9,58 @@ Public Class frmContainerUebersicht
     ''' </summary>
     Public Shared demodaten As Boolean = False
 
+    ''' <summary>
+    ''' The background services, started once with the first overview.
+    ''' </summary>
+    Private Shared _Transfer As Transfer
+
     Private Sub frmContainerUebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If IsNothing(_Transfer) Then
+            _Transfer = New Transfer
+            _Transfer.Start()
+        End If
+        AddHandler _Transfer.GotData, AddressOf Transfer_GotData
+        AddHandler _Transfer.FileProgressbarVisible, AddressOf Transfer_FileProgressbarVisible
+        AddHandler _Transfer.FileProgressbarMax, AddressOf Transfer_FileProgressbarMax
+        AddHandler _Transfer.FileProgressbarStep, AddressOf Transfer_FileProgressbarStep
         Lade_Liste()
     End Sub
+
+    Private Sub frmContainerUebersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler _Transfer.GotData, AddressOf Transfer_GotData
+        RemoveHandler _Transfer.FileProgressbarVisible, AddressOf Transfer_FileProgressbarVisible
+        RemoveHandler _Transfer.FileProgressbarMax, AddressOf Transfer_FileProgressbarMax
+        RemoveHandler _Transfer.FileProgressbarStep, AddressOf Transfer_FileProgressbarStep
+    End Sub
+
+#Region "Transfer events (they come from the services' threads)"
+    Private Sub Transfer_GotData()
+        Im_Fenster(Sub() Lade_Liste())
+    End Sub
+
+    Private Sub Transfer_FileProgressbarVisible(value As Boolean)
+        Im_Fenster(Sub()
+                       pgbDateien.Value = 0
+                       pgbDateien.Visible = value
+                   End Sub)
+    End Sub
+
+    Private Sub Transfer_FileProgressbarMax(value As Integer)
+        Im_Fenster(Sub() pgbDateien.Maximum = value)
+    End Sub
+
+    Private Sub Transfer_FileProgressbarStep()
+        Im_Fenster(Sub() pgbDateien.PerformStep())
+    End Sub
+
+    Private Sub Im_Fenster(Aktion As Action)
+        Try
+            If IsHandleCreated AndAlso Not IsDisposed Then Invoke(Aktion)
+        Catch ex As Exception
+            Console.WriteLine(ex.ToString)
+        End Try
+    End Sub
+#End Region
 
     Public Sub Lade_Liste()
         Using Datenbank As New SQLite.clsSqLite
@@ -25,6 +74,10 @@ Public Class frmContainerUebersicht
             dtgStacker.DataSource = ds.Tables(0)
         End Using
         Termine_Markieren()
+        If My.Settings.SendDisplay Then
+            Dim Anzeige As New clsDisplay
+            Anzeige.save()
+        End If
     End Sub
 
     ''' <summary>

@@ -444,5 +444,15 @@ Namespace My
                 Me("AbgleichRestIntervall") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("pool.ntp.org")> _
+        Public Property NTPServer() As String
+            Get
+                Return CType(Me("NTPServer"), String)
+            End Get
+            Set(value As String)
+                Me("NTPServer") = value
+            End Set
+        End Property
     End Class
 End Namespace

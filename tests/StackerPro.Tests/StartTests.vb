@@ -14,13 +14,14 @@ Public Class StartTests
         For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
         Next
+        Dim Vorher = Lizenzfenster()
         Dim Programm = Process.Start(New ProcessStartInfo("mono", "StackerPro.exe") With {.WorkingDirectory = Ordner, .UseShellExecute = False})
         Try
             Dim Bis = Now.AddSeconds(60)
-            Do Until Fenster_offen("Lizenz") OrElse Now > Bis
+            Do Until Lizenzfenster() > Vorher OrElse Now > Bis
                 Thread.Sleep(500)
             Loop
-            Assert.True(Fenster_offen("Lizenz"))
+            Assert.Equal(Vorher + 1, Lizenzfenster())
             Assert.False(Programm.HasExited)
             Using Verbindung As New SqliteConnection("Data Source=" & Path.Combine(Ordner, "StackerPro.db"))
                 Verbindung.Open()
@@ -38,10 +39,13 @@ Public Class StartTests
         End Try
     End Sub
 
-    Private Function Fenster_offen(sTitel As String) As Boolean
+    ''' <summary>
+    ''' How many windows titled "Lizenz" the display has.
+    ''' </summary>
+    Private Function Lizenzfenster() As Integer
         Dim Abfrage = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim Ausgabe = Abfrage.StandardOutput.ReadToEnd()
         Abfrage.WaitForExit()
-        Return Ausgabe.Contains("""" & sTitel & """")
+        Return Ausgabe.Split(ChrW(10)).Count(Function(z) z.Contains("""Lizenz"""))
     End Function
 End Class
