@@ -52,6 +52,7 @@ Public Class frmContainerDetails
             btnContainerSet.Enabled = False
         Else
             btnContainerSet.Enabled = True
+            txtContainerID.ReadOnly = False
         End If
         ' Shows the container type while the ID field is empty.
         txtContainerID.Watermark = _Container.ContainerTyp ' ggf. im Falle einer Neuanlage den Container Typen anzeigen
@@ -530,7 +531,7 @@ Public Class frmContainerDetails
 
     Private Sub txtCheckergebnis_TextChanged(sender As Object, e As EventArgs) Handles txtCheckergebnis.TextChanged
         ' The first letter of the check result picks the colour: U red, S green, N yellow.
-        Select Case txtCheckergebnis.Text.ToUpper.Substring(0, 1)
+        Select Case Mid(txtCheckergebnis.Text.ToUpper, 1, 1)
             Case "U"
                 txtCheckergebnis.BackColor = Color.Red
                 txtCheckergebnis.ForeColor = Color.White

@@ -33,6 +33,16 @@ Public Class frmContainerUebersicht
         RemoveHandler _Transfer.FileProgressbarStep, AddressOf Transfer_FileProgressbarStep
     End Sub
 
+    ''' <summary>
+    ''' A click on a job opens it; the list is read again when it closes.
+    ''' </summary>
+    Private Sub dtgStacker_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgStacker.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim Details As New frmContainerDetails(CInt(CType(dtgStacker.Rows(e.RowIndex).DataBoundItem, DataRowView)("ID")))
+        Details.ShowDialog()
+        Lade_Liste()
+    End Sub
+
 #Region "Transfer events (they come from the services' threads)"
     Private Sub Transfer_GotData()
         Im_Fenster(Sub() Lade_Liste())

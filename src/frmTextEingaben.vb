@@ -133,15 +133,15 @@ Public Class frmTextEingaben
                     sSQL = "select ContainerID FROM Bestand WHERE Reeder like @Reeder"
                 End If
             Else
-                sSQL = "select ContainerID FROM Bestand"
+                sSQL = "select ContainerID FROM Bestand WHERE 1 = 1"
             End If
 
             If _NichtHeuteAngeliefert Then 'Bei einer AnmeldungLeerVerladung sollen ohne Container verwendet werden die heute angeliefert wurden und keine leeren im Auto sind
                 sSQL = String.Format("{0} AND (Date(Eingang) < Date('{1}') OR Eingang is null)", sSQL, SQLite.clsSqLite.SqlDatum(Now))
             End If
 
-            If IsNothing(_Gefahrgut) = False Then
-                sSQL = String.Format("{0} AND Gefahrgut", sSQL, SQLite.clsSqLite.SqlDatum(Now))
+            If _Gefahrgut.GetValueOrDefault Then
+                sSQL = String.Format("{0} AND Gefahrgut = 'True'", sSQL, SQLite.clsSqLite.SqlDatum(Now))
             End If
 
 

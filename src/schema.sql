@@ -17,7 +17,8 @@ CREATE TABLE `Container` (
 );
 CREATE TABLE `Bestand` (
 	`Reeder`	VARCHAR ( 10 ),
-	`ContainerID`	VARCHAR ( 11 )
+	`ContainerID`	VARCHAR ( 11 ),
+	`Gefahrgut`	BOOLEAN
 );
 CREATE TABLE `Uebertragungen` (
 	`ID`	INTEGER PRIMARY KEY AUTOINCREMENT,
