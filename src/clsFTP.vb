@@ -50,7 +50,7 @@ Public Class clsFTP
                     'von Host eingelesene Dateien umbenennen, damit sie beim lokalen, manuellen Einlesen erkannt werden
                     Try
                         Dim foundFiles As ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(clsHelpers.GetLocalIn,
-                        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, ".*.xml")
+                        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, ".*.xml", ".*.zip")
                         For Each foundFile As String In foundFiles
                             Try
                                 ' Mid(..., 2) drops the leading dot, e.g. ".7_A.xml" becomes

@@ -57,7 +57,7 @@ Public Class clssFTP
           Dim files As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
           ' Mid(...,2) drops the leading dot, e.g. ".12_a.xml" becomes "12_a.xml" in the top inbox
           ' folder. One failed rename ends this pass for the remaining files.
-          files = My.Computer.FileSystem.GetFiles(clsHelpers.GetLocalIn, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, ".*.xml")
+          files = My.Computer.FileSystem.GetFiles(clsHelpers.GetLocalIn, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, ".*.xml", ".*.zip")
           For Each file As String In files
             Rename(file, Path.Combine(clsHelpers.GetLocalIn, Mid(Path.GetFileName(file), 2)))
           Next
