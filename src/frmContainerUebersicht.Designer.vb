@@ -34,6 +34,10 @@ Partial Class frmContainerUebersicht
         Me.colGefahrgut = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.pnlButtons = New System.Windows.Forms.FlowLayoutPanel()
         Me.pgbDateien = New System.Windows.Forms.ProgressBar()
+        Me.btnProtokoll = New System.Windows.Forms.Button()
+        Me.btnUmfuhr = New System.Windows.Forms.Button()
+        Me.btnContainerDaten = New System.Windows.Forms.Button()
+        Me.btnEinstellungen = New System.Windows.Forms.Button()
         CType(Me.dtgStacker, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -168,10 +172,50 @@ Partial Class frmContainerUebersicht
         '
         'pnlButtons
         '
+        Me.pnlButtons.Controls.Add(Me.btnProtokoll)
+        Me.pnlButtons.Controls.Add(Me.btnUmfuhr)
+        Me.pnlButtons.Controls.Add(Me.btnContainerDaten)
+        Me.pnlButtons.Controls.Add(Me.btnEinstellungen)
         Me.pnlButtons.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlButtons.Name = "pnlButtons"
         Me.pnlButtons.Size = New System.Drawing.Size(1008, 78)
         Me.pnlButtons.TabIndex = 1
+        '
+        'btnProtokoll
+        '
+        Me.btnProtokoll.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnProtokoll.Name = "btnProtokoll"
+        Me.btnProtokoll.Size = New System.Drawing.Size(240, 66)
+        Me.btnProtokoll.TabIndex = 3
+        Me.btnProtokoll.Text = "Protokoll (F7)"
+        Me.btnProtokoll.UseVisualStyleBackColor = True
+        '
+        'btnUmfuhr
+        '
+        Me.btnUmfuhr.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUmfuhr.Name = "btnUmfuhr"
+        Me.btnUmfuhr.Size = New System.Drawing.Size(240, 66)
+        Me.btnUmfuhr.TabIndex = 4
+        Me.btnUmfuhr.Text = "Umfuhr (F8)"
+        Me.btnUmfuhr.UseVisualStyleBackColor = True
+        '
+        'btnContainerDaten
+        '
+        Me.btnContainerDaten.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnContainerDaten.Name = "btnContainerDaten"
+        Me.btnContainerDaten.Size = New System.Drawing.Size(240, 66)
+        Me.btnContainerDaten.TabIndex = 5
+        Me.btnContainerDaten.Text = "Container-Daten (F9)"
+        Me.btnContainerDaten.UseVisualStyleBackColor = True
+        '
+        'btnEinstellungen
+        '
+        Me.btnEinstellungen.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnEinstellungen.Name = "btnEinstellungen"
+        Me.btnEinstellungen.Size = New System.Drawing.Size(240, 66)
+        Me.btnEinstellungen.TabIndex = 6
+        Me.btnEinstellungen.Text = "Einstellungen (F10)"
+        Me.btnEinstellungen.UseVisualStyleBackColor = True
         '
         'pgbDateien
         '
@@ -215,4 +259,8 @@ Partial Class frmContainerUebersicht
     Friend WithEvents colGefahrgut As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents pnlButtons As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents pgbDateien As System.Windows.Forms.ProgressBar
+    Friend WithEvents btnProtokoll As System.Windows.Forms.Button
+    Friend WithEvents btnUmfuhr As System.Windows.Forms.Button
+    Friend WithEvents btnContainerDaten As System.Windows.Forms.Button
+    Friend WithEvents btnEinstellungen As System.Windows.Forms.Button
 End Class

@@ -23,7 +23,60 @@ Public Class frmContainerUebersicht
         AddHandler _Transfer.FileProgressbarVisible, AddressOf Transfer_FileProgressbarVisible
         AddHandler _Transfer.FileProgressbarMax, AddressOf Transfer_FileProgressbarMax
         AddHandler _Transfer.FileProgressbarStep, AddressOf Transfer_FileProgressbarStep
+        btnEinstellungen.Enabled = Ist_Admin()
         Lade_Liste()
+    End Sub
+
+    ''' <summary>
+    ''' Only a user whose Userliste row has Admin may open the settings.
+    ''' </summary>
+    Private Function Ist_Admin() As Boolean
+        Using Datenbank As New SQLite.clsSqLite
+            Dim CMDValues As New Dictionary(Of String, Object)
+            CMDValues.Add("@Code", clsHelpers.MyLogin.Code)
+            Datenbank.ExecuteWithParametersAsDatareader("SELECT Admin FROM Userliste WHERE Code = @Code", CMDValues)
+            Return Datenbank.DataReader.Read AndAlso Datenbank.DataReader("Admin").ToString = "True"
+        End Using
+    End Function
+
+    Private Sub btnEinstellungen_Click(sender As Object, e As EventArgs) Handles btnEinstellungen.Click
+        Dim Einstellungen As New frmSettings
+        Einstellungen.MyParent = Me
+        Einstellungen.ShowDialog()
+        Lade_Liste()
+    End Sub
+
+    Private Sub btnProtokoll_Click(sender As Object, e As EventArgs) Handles btnProtokoll.Click
+        Dim Protokoll As New frmProtokoll
+        Protokoll.ShowDialog()
+        Lade_Liste()
+    End Sub
+
+    Private Sub btnUmfuhr_Click(sender As Object, e As EventArgs) Handles btnUmfuhr.Click
+        Dim Umfuhr As New frmContainerUmfuhr()
+        Umfuhr.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The sync server's data of the selected job's container.
+    ''' </summary>
+    Private Sub btnContainerDaten_Click(sender As Object, e As EventArgs) Handles btnContainerDaten.Click
+        If IsNothing(dtgStacker.CurrentRow) Then Exit Sub
+        Dim Daten As New ContainerDaten(CType(dtgStacker.CurrentRow.DataBoundItem, DataRowView)("ContainerID").ToString)
+        Daten.ShowDialog()
+    End Sub
+
+    Private Sub frmContainerUebersicht_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.F7
+                btnProtokoll.PerformClick()
+            Case Keys.F8
+                btnUmfuhr.PerformClick()
+            Case Keys.F9
+                btnContainerDaten.PerformClick()
+            Case Keys.F10
+                btnEinstellungen.PerformClick()
+        End Select
     End Sub
 
     Private Sub frmContainerUebersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -75,7 +128,7 @@ Public Class frmContainerUebersicht
     Public Sub Lade_Liste()
         Using Datenbank As New SQLite.clsSqLite
             Dim ds As DataSet = Datenbank.FillDatasetWithQueryWithParameters(
-                "SELECT ID, FremdID, Referenz, Reeder, ifnull(ContainerID, '') || ' / ' || ifnull(ContainerTyp, '') AS Container, ContainerTyp, " &
+                "SELECT ID, FremdID, Referenz, Reeder, ContainerID, ifnull(ContainerID, '') || ' / ' || ifnull(ContainerTyp, '') AS Container, ContainerTyp, " &
                 "ifnull(PlatzVon, '') || ' / ' || ifnull(Reeder, '') AS Stellplatz, PlatzNach, " &
                 "case when Wiegen = 'True' then 'JA' else 'Nein' end AS Wiegen, GewichtSoll, Kennzeichen, Kunde, Memo, " &
                 "case when Gefahrgut = 'True' then 'JA' else '' end AS Gefahrgut, ErledigtBis " &

@@ -394,7 +394,7 @@ Public Class frmSettings
     Private Sub btnGetFingerprint_Click(sender As System.Object, e As System.EventArgs) Handles btnGetFingerprint.Click
         If eingabe_for_Fingerprint_OK() Then
             Try
-                Me.txtsFTPHostFingerprint.Text = FTP_DLL.ClsSFTP.GetFingerprint(Me.txtsFTPServer.Text, Me.txtsFTPUser.Text, Me.txtsFTPUser.Text, CInt(Val(Me.txtsFTPPort.Text)))
+                Me.txtsFTPHostFingerprint.Text = FTP_DLL.ClsSFTP.GetFingerprint(Me.txtsFTPServer.Text, Me.txtsFTPUser.Text, Me.txtsFTPPass.Text, CInt(Val(Me.txtsFTPPort.Text)))
             Catch ex As Exception
                 MsgBox("Fehler beim abrufen des Fingerprints: " & vbNewLine & ex.Message)
             End Try
