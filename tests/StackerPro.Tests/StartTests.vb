@@ -4,8 +4,9 @@ Imports Microsoft.Data.Sqlite
 Public Class StartTests
 
     ''' <summary>
-    ''' The program started as a user starts it, from a folder of its own: the database is created
-    ''' and migrated, the start is recorded and, with no licence file, the licence dialog opens.
+    ''' The program started as a user starts it, from a folder of its own: the old licence file is
+    ''' renamed, the database is created and migrated, the start is recorded and, as the licence is
+    ''' not valid, the licence dialog opens.
     ''' </summary>
     <Fact>
     Public Sub Start_migriert_die_Datenbank_und_oeffnet_den_Lizenzdialog()
@@ -14,6 +15,7 @@ Public Class StartTests
         For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
         Next
+        File.WriteAllBytes(Path.Combine(Ordner, "StackerPro.lic"), {1, 2, 3})
         Dim Vorher = Lizenzfenster()
         Dim Programm = Process.Start(New ProcessStartInfo("mono", "StackerPro.exe") With {.WorkingDirectory = Ordner, .UseShellExecute = False})
         Try
@@ -23,6 +25,8 @@ Public Class StartTests
             Loop
             Assert.Equal(Vorher + 1, Lizenzfenster())
             Assert.False(Programm.HasExited)
+            Assert.True(File.Exists(Path.Combine(Ordner, "StackerPro.StackerProLic")))
+            Assert.False(File.Exists(Path.Combine(Ordner, "StackerPro.lic")))
             Using Verbindung As New SqliteConnection("Data Source=" & Path.Combine(Ordner, "StackerPro.db"))
                 Verbindung.Open()
                 Dim Befehl = Verbindung.CreateCommand()
