@@ -8,11 +8,7 @@ Public Class AbsturzTests
     ''' </summary>
     <Fact>
     Public Sub Unbehandelter_Fehler_schreibt_den_Bericht_und_beendet_das_Programm()
-        Dim Ordner = Path.Combine(Path.GetTempPath(), "StackerProAbsturz" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(Ordner)
-        For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
-            If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
-        Next
+        Dim Ordner = Programmkopie("StackerProAbsturz")
         File.Copy("/usr/lib/mono/4.5/csharp.exe", Path.Combine(Ordner, "csharp.exe"))
         File.WriteAllText(Path.Combine(Ordner, "absturz.cs"),
             "var t = new System.Windows.Forms.Timer { Interval = 500 };" & vbLf &

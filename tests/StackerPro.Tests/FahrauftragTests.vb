@@ -24,10 +24,6 @@ Public Class FahrauftragTests
         Return CInt(Wert("SELECT max(ID) FROM Container"))
     End Function
 
-    Private Shared Sub Klick(Grid As DataGridView, Spalte As Integer, Zeile As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Spalte, Zeile)})
-    End Sub
-
     ''' <summary>
     ''' The driver opens a job without container from the overview, picks a container and a spot,
     ''' takes the simulated weight and confirms: the job is done, its result queued, the container
@@ -57,7 +53,7 @@ Public Class FahrauftragTests
                                                         Gewicht = Val(Details.txtGewichtTatsaechlich.Text)
                                                         Details.btnBestaetigt.PerformClick()
                                                     End Sub)
-                Klick(Uebersicht.dtgStacker, 4, 0)
+                Klick(Uebersicht.dtgStacker, "colContainer", 0)
                 Assert.Equal(0, Uebersicht.dtgStacker.Rows.Count)
             End Using
         Finally

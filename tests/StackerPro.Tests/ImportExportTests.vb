@@ -9,11 +9,7 @@ Public Class ImportExportTests
     Public Sub New(Sync As SyncServerFixture)
         _Sync = Sync
         Datenbank_Neu()
-        For Each Ordner In {clsHelpers.GetLocalIn, clsHelpers.GetLocalOut}
-            For Each Datei In Directory.GetFiles(Ordner)
-                File.Delete(Datei)
-            Next
-        Next
+        Ein_und_Ausgang_leeren()
     End Sub
 
     Private Shared Function Auftrag(FremdID As Integer, Reeder As String, Optional Loeschen As Boolean = False) As String

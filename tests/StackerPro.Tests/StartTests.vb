@@ -10,11 +10,7 @@ Public Class StartTests
     ''' </summary>
     <Fact>
     Public Sub Start_migriert_die_Datenbank_und_oeffnet_den_Lizenzdialog()
-        Dim Ordner = Path.Combine(Path.GetTempPath(), "StackerProStart" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(Ordner)
-        For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
-            If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
-        Next
+        Dim Ordner = Programmkopie("StackerProStart")
         File.WriteAllBytes(Path.Combine(Ordner, "StackerPro.lic"), {1, 2, 3})
         Dim Vorher = Lizenzfenster()
         Dim Programm = Process.Start(New ProcessStartInfo("mono", "StackerPro.exe") With {.WorkingDirectory = Ordner, .UseShellExecute = False})

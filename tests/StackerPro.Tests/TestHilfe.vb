@@ -34,6 +34,36 @@ Friend Module TestHilfe
     End Function
 
     ''' <summary>
+    ''' A copy of the program (with schema and libraries) in a new folder of its own.
+    ''' </summary>
+    Function Programmkopie(sName As String) As String
+        Dim Ordner = Path.Combine(Path.GetTempPath(), sName & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        For Each Datei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            If {".exe", ".dll", ".config", ".sql"}.Contains(Path.GetExtension(Datei)) Then File.Copy(Datei, Path.Combine(Ordner, Path.GetFileName(Datei)))
+        Next
+        Return Ordner
+    End Function
+
+    ''' <summary>
+    ''' Empties the inbox and the outbox beside the program.
+    ''' </summary>
+    Sub Ein_und_Ausgang_leeren()
+        For Each Ordner In {clsHelpers.GetLocalIn, clsHelpers.GetLocalOut}
+            For Each Datei In Directory.GetFiles(Ordner)
+                File.Delete(Datei)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A click on a grid cell, as the grid raises it.
+    ''' </summary>
+    Sub Klick(Grid As DataGridView, Spalte As String, Zeile As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.Columns(Spalte).Index, Zeile)})
+    End Sub
+
+    ''' <summary>
     ''' Runs Aktion on the first visible form of type T, from a timer of the calling thread, so a
     ''' dialog that the next call shows modally can be answered.
     ''' </summary>

@@ -21,11 +21,7 @@ Public Class TransferwegTests : Implements IDisposable
         Einstellungen.Reload()
         Einstellungen.StackerID = "S1"
         clsHelpers.MyLizenz = New Lizenz
-        For Each Ordner In {clsHelpers.GetLocalIn, clsHelpers.GetLocalOut}
-            For Each Datei In Directory.GetFiles(Ordner)
-                File.Delete(Datei)
-            Next
-        Next
+        Ein_und_Ausgang_leeren()
         For Each Ordner In {"out", "in"}
             Directory.CreateDirectory(Path.Combine(Wurzel, Ordner))
         Next

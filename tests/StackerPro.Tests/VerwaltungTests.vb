@@ -26,10 +26,6 @@ Public Class VerwaltungTests : Implements IDisposable
         File.Delete(Path.Combine(Application.StartupPath, "spalten.xml"))
     End Sub
 
-    Private Shared Sub Klick(Grid As DataGridView, Spalte As String, Zeile As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.Columns(Spalte).Index, Zeile)})
-    End Sub
-
     ''' <summary>
     ''' An admin opens the settings from the overview: only the licensed route is offered, the
     ''' fields, a new user and the column layout (order moved, widths taken from the overview) are
