@@ -15,6 +15,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Mono's settings provider writes a value that still is the default as empty; every value
+        ''' is assigned before the save, so the defaults are written as they are.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each Eigenschaft As Global.System.Configuration.SettingsProperty In Properties
+                Me(Eigenschaft.Name) = Me(Eigenschaft.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property StackerID() As String
             Get

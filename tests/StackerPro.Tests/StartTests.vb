@@ -5,14 +5,18 @@ Public Class StartTests
 
     ''' <summary>
     ''' The program started as a user starts it, from a folder of its own: the old licence file is
-    ''' renamed, the database is created and migrated, the start is recorded and, as the licence is
-    ''' not valid, the licence dialog opens.
+    ''' renamed, the database is created and migrated, the start is recorded, the settings are saved
+    ''' with their defaults and the version set and, as the licence is not valid, the licence dialog
+    ''' opens.
     ''' </summary>
     <Fact>
     Public Sub Start_migriert_die_Datenbank_und_oeffnet_den_Lizenzdialog()
         Dim Ordner = Programmkopie("StackerProStart")
         File.WriteAllBytes(Path.Combine(Ordner, "StackerPro.lic"), {1, 2, 3})
         Dim Vorher = Lizenzfenster()
+        Dim Einstellungsordner = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "StackerPro")
+        Directory.CreateDirectory(Einstellungsordner)
+        Dim Bekannt = Directory.GetFiles(Einstellungsordner, "user.config", SearchOption.AllDirectories)
         Dim Programm = Process.Start(New ProcessStartInfo("mono", "StackerPro.exe") With {.WorkingDirectory = Ordner, .UseShellExecute = False})
         Try
             Dim Bis = Now.AddSeconds(60)
@@ -23,6 +27,9 @@ Public Class StartTests
             Assert.False(Programm.HasExited)
             Assert.True(File.Exists(Path.Combine(Ordner, "StackerPro.StackerProLic")))
             Assert.False(File.Exists(Path.Combine(Ordner, "StackerPro.lic")))
+            Dim Gespeichert = XDocument.Load(Directory.GetFiles(Einstellungsordner, "user.config", SearchOption.AllDirectories).Except(Bekannt).Single).Descendants("setting").ToDictionary(Function(e) e.Attribute("name").Value, Function(e) e.Value.Trim)
+            Assert.Equal({"3.2", "Seriell", "DESC", "COM1", "None", "One", "Text", "pool.ntp.org", "1"},
+                         {"SettingsVersion", "WaagenSchnittstelle", "Sortierung", "SerialPort", "Parity", "StopBits", "CurrentTransmissionType", "NTPServer", "FTPIntervall"}.Select(Function(n) Gespeichert(n)).ToArray)
             Using Verbindung As New SqliteConnection("Data Source=" & Path.Combine(Ordner, "StackerPro.db"))
                 Verbindung.Open()
                 Dim Befehl = Verbindung.CreateCommand()
