@@ -36,9 +36,11 @@ Public Class clsGetIN
     End Sub
 
     ''' <summary>
-    ''' One pass over the inbox. Passes of several readers run one after the other.
+    ''' One pass over the inbox. Passes of several readers run one after the other. GotData only
+    ''' follows a pass that imported a file.
     ''' </summary>
     Public Sub Einlesen()
+        Dim Eingelesen As Boolean = False
         SyncLock Sperre
             Dim Dateien = Directory.GetFiles(clsHelpers.GetLocalIn).Where(Function(d) Not Path.GetFileName(d).StartsWith(".") AndAlso
                                                                              (d.ToLower.EndsWith(".xml") OrElse d.ToLower.EndsWith(".zip"))).OrderBy(Function(d) d).ToList
@@ -62,6 +64,7 @@ Public Class clsGetIN
                         End Using
                     End If
                     File.Delete(Datei)
+                    Eingelesen = True
                 Catch ex As Exception
                     Console.WriteLine(Datei & ": " & ex.ToString)
                 End Try
@@ -69,7 +72,7 @@ Public Class clsGetIN
             Next
             RaiseEvent FileProgressbarVisible(False)
         End SyncLock
-        RaiseEvent GotData()
+        If Eingelesen Then RaiseEvent GotData()
     End Sub
 
     Private Sub Speichere_XML(Inhalt As Stream)

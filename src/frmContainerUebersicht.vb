@@ -58,11 +58,14 @@ Public Class frmContainerUebersicht
     End Sub
 
     ''' <summary>
-    ''' The sync server's data of the selected job's container.
+    ''' The sync server's data of the highlighted job's container (Mono keeps the highlight when the
+    ''' list is read again, the current row not); nothing for a job without container.
     ''' </summary>
     Private Sub btnContainerDaten_Click(sender As Object, e As EventArgs) Handles btnContainerDaten.Click
-        If IsNothing(dtgStacker.CurrentRow) Then Exit Sub
-        Dim Daten As New ContainerDaten(CType(dtgStacker.CurrentRow.DataBoundItem, DataRowView)("ContainerID").ToString)
+        If dtgStacker.SelectedRows.Count = 0 Then Exit Sub
+        Dim ContainerID As String = CType(dtgStacker.SelectedRows(0).DataBoundItem, DataRowView)("ContainerID").ToString
+        If ContainerID = "" Then Exit Sub
+        Dim Daten As New ContainerDaten(ContainerID)
         Daten.ShowDialog()
     End Sub
 

@@ -51,12 +51,15 @@ Public Class ImportExportTests
     ''' <summary>
     ''' The root element picks the class; a job with the same FremdID replaces the old one, Loeschen
     ''' and ContainerRemove remove it; stock and spot lists replace theirs; zip entries count like
-    ''' files; a file whose name begins with a dot is left alone, a broken one stays.
+    ''' files; a file whose name begins with a dot is left alone, a broken one stays; GotData follows
+    ''' a pass that imported something.
     ''' </summary>
     <Fact>
     Public Sub Import_Regeln()
         Dim Eingang = clsHelpers.GetLocalIn
         Dim Leser As New clsGetIN
+        Dim Gemeldet As Integer
+        AddHandler Leser.GotData, Sub() Gemeldet += 1
         File.WriteAllText(Path.Combine(Eingang, "a1.xml"), Auftrag(1, "MSK"))
         File.WriteAllText(Path.Combine(Eingang, "a2.xml"), Auftrag(2, "MSK"))
         File.WriteAllText(Path.Combine(Eingang, "a3.xml"), Auftrag(3, "MSK"))
@@ -82,6 +85,10 @@ Public Class ImportExportTests
         Leser.Einlesen()
         Assert.Equal(New Object() {1L}, Werte("SELECT FremdID FROM Container"))
         Assert.Equal("CMA", Wert("SELECT Reeder FROM Container"))
+        Assert.Equal(2, Gemeldet)
+        ' A pass that finds only files it can't read reports no new data.
+        Leser.Einlesen()
+        Assert.Equal(2, Gemeldet)
     End Sub
 
     Private Shared Function Werte(sSQL As String) As Object()
