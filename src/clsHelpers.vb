@@ -70,13 +70,13 @@ Public Module clsHelpers
     End Function
 
     ''' <summary>
-    ''' Replaces all rows of Userliste with the given users.
+    ''' Replaces all rows of Userliste with the given users; a row without a code is no user.
     ''' </summary>
     Public Sub Speichere_Userliste(Liste As List(Of UserListe))
         Using Datenbank As New SQLite.clsSqLite
             Datenbank.StartTransaction()
             Datenbank.ExecuteWithParametersWithoutDatareader("DELETE FROM Userliste", Nothing)
-            For Each User In Liste
+            For Each User In Liste.Where(Function(u) Not String.IsNullOrEmpty(u.Code))
                 Dim CMDValues As New Dictionary(Of String, Object)
                 CMDValues.Add("@Code", User.Code)
                 CMDValues.Add("@Name", User.Name)

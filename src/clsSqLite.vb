@@ -57,7 +57,14 @@ Namespace Global.SQLite
             Dim ds As New DataSet
             Dim Tabelle As New DataTable
             Using Leser = NeuerBefehl(sSQL, Parameter).ExecuteReader()
+                ' A column declared BOOLEAN comes back as Boolean, in its place, False in a new row.
+                Dim Boolesch = Enumerable.Range(0, Leser.FieldCount).Where(Function(i) Leser.GetDataTypeName(i).ToUpper = "BOOLEAN").ToList
+                Dim Spalten = Boolesch.Select(Function(i) New DataColumn(Leser.GetName(i), GetType(Boolean)) With {.DefaultValue = False}).ToList
+                Tabelle.Columns.AddRange(Spalten.ToArray)
                 Tabelle.Load(Leser)
+                For i = Boolesch.Count - 1 To 0 Step -1
+                    Spalten(i).SetOrdinal(Boolesch(i))
+                Next
             End Using
             ds.Tables.Add(Tabelle)
             Return ds

@@ -29,8 +29,9 @@ Public Class VerwaltungTests : Implements IDisposable
     ''' <summary>
     ''' An admin opens the settings from the overview: only the licensed route is offered, the
     ''' fields, a new user and the column layout (order moved, widths taken from the overview) are
-    ''' saved and still there after reloading, and the overview shows the new layout. A user who is
-    ''' no admin can't open them.
+    ''' saved and still there after reloading, and the overview shows the new layout. The user list
+    ''' shows the administrator ticked, stores the new user and not the grid's empty new row. A user
+    ''' who is no admin can't open them.
     ''' </summary>
     <Fact>
     Public Sub Einstellungen_speichern_Felder_Benutzer_und_Spalten()
@@ -39,6 +40,7 @@ Public Class VerwaltungTests : Implements IDisposable
         Dim Wege As String() = Nothing
         Dim Reiter As String() = Nothing
         Dim Rot As Boolean
+        Dim Admin As Object = Nothing
         Using Uebersicht As New frmContainerUebersicht
             Uebersicht.Show()
             Assert.True(Uebersicht.btnEinstellungen.Enabled)
@@ -52,13 +54,15 @@ Public Class VerwaltungTests : Implements IDisposable
                                             f.chkGefahrgut.Checked = True
                                             Klicken(f.btnGetFingerprint)
                                             Rot = f.txtsFTPServer.BackColor = Color.Red AndAlso f.txtsFTPUser.BackColor = Color.Red AndAlso f.txtsFTPPass.BackColor = Color.Red
+                                            Admin = f.dtgUser.Rows(0).Cells("colAdmin").Value
                                             ' colFremdId moves up above colID, colID down below colReferenz.
                                             Klick(f.dtgSpalten, "colSpalteHoch", 1)
                                             Klick(f.dtgSpalten, "colSpalteRunter", 1)
                                             f.dtgSpalten.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colSpaltenName").Value) = "colKunde").Cells("colSpaltenTitel").Value = "Spediteur"
                                             Uebersicht.dtgStacker.Columns("colKunde").Width = 333
                                             Klicken(f.btnSpaltenbreite)
-                                            CType(f.dtgUser.DataSource, DataTable).Rows.Add(Nothing, "2000", "Fahrer", "False")
+                                            ' A new user whose Admin box was not touched; the grid's empty new row stays behind it.
+                                            CType(f.dtgUser.DataSource, DataTable).Rows.Add(Nothing, "2000", "Fahrer")
                                             f.btnBestaetigt.PerformClick()
                                         End Sub)
             Uebersicht.btnEinstellungen.PerformClick()
@@ -72,6 +76,8 @@ Public Class VerwaltungTests : Implements IDisposable
         Assert.Contains("tabsFTP", Reiter)
         Assert.Contains("tabSamba", Reiter)
         Assert.True(Rot)
+        Assert.Equal(Of Object)(True, Admin)
+        Assert.Equal(2L, Wert("SELECT count(*) FROM Userliste"))
 
         Einstellungen.Reload()
         Assert.Equal("S7", Einstellungen.StackerID)
@@ -202,8 +208,8 @@ Public Class VerwaltungTests : Implements IDisposable
     End Sub
 
     ''' <summary>
-    ''' Container info for the selected job: the sync server's data, hazard classes and UN numbers
-    ''' split into their boxes, and the date of the data.
+    ''' Container info for the highlighted job: the sync server's data, hazard classes and UN numbers
+    ''' split into their boxes, and the date of the data; nothing for a job without container.
     ''' </summary>
     <Fact>
     Public Sub Containerdaten_zeigen_die_Daten_des_Abgleichservers()
@@ -211,15 +217,19 @@ Public Class VerwaltungTests : Implements IDisposable
         Directory.CreateDirectory(Path.Combine(_Sync.Daten, "containers"))
         File.WriteAllText(Path.Combine(_Sync.Daten, "containers", "MSKU1234565.json"),
                           "{""ContainerNR"": ""MSKU1234565"", ""Reeder"": ""MSK"", ""Gefahrenklasse"": ""3,8"", ""UN_Nummer"": ""1203,1993"", ""Aktualisiert"": ""2026-12-01T08:30:00""}")
-        Ausfuehren("INSERT INTO Container (FremdID, Referenz, Reeder, ContainerID, ContainerTyp, PlatzVon, PlatzNach, Wiegen, GewichtSoll, Erledigt) VALUES (81, 'R81', 'MSK', 'MSKU1234565', '20DV', 'A01', 'B01', 'False', 0, 'False')")
+        Ausfuehren("INSERT INTO Container (FremdID, Referenz, Reeder, ContainerID, ContainerTyp, PlatzVon, PlatzNach, Wiegen, GewichtSoll, Erledigt) VALUES (81, 'R81', 'MSK', 'MSKU1234565', '20DV', 'A01', 'B01', 'False', 0, 'False'), " &
+                   "(82, 'R82', 'MSK', NULL, '20DV', 'A02', 'B02', 'False', 0, 'False')")
         Dim Felder As String() = Nothing
         Using Uebersicht As New frmContainerUebersicht
             Uebersicht.Show()
-            Uebersicht.dtgStacker.CurrentCell = Uebersicht.dtgStacker.Rows(0).Cells("colContainer")
             Beim_Dialog(Of ContainerDaten)(Sub(f)
                                                Felder = {f.txtContainerNR.Text, f.txtReeder.Text, f.txtGefahrenKlasse1.Text, f.txtGefahrenKlasse2.Text, f.txtUNNr1.Text, f.txtUNNr2.Text, f.lblStand.Text}
                                                f.btnAbbruch.PerformClick()
                                            End Sub)
+            ' The newest job, first in the list, has no container yet: nothing opens.
+            Uebersicht.btnContainerDaten.PerformClick()
+            Assert.Null(Felder)
+            Uebersicht.dtgStacker.CurrentCell = Uebersicht.dtgStacker.Rows(1).Cells("colContainer")
             Uebersicht.btnContainerDaten.PerformClick()
         End Using
         Assert.Equal({"MSKU1234565", "MSK", "3", "8", "1203", "1993", "Stand: 01.12.2026 08:30"}, Felder)
