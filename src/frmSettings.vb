@@ -223,6 +223,10 @@ Public Class frmSettings
             Using db As New SQLite.clsSqLite
                 Dim ds As DataSet = db.FillDatasetWithQueryWithParameters("select * from Userliste", Nothing)
                 Try
+                    ' Mono's placeholder new row ends the program when a bound grid's edit ends;
+                    ' an empty row of the table takes the new user instead (see CellEndEdit).
+                    .AllowUserToAddRows = False
+                    ds.Tables(0).Rows.Add()
                     .DataSource = ds.Tables(0)
                 Catch ex2 As Exception
 
@@ -302,6 +306,14 @@ Public Class frmSettings
         End Try
 
         fuelle_DatagridSpalten()
+    End Sub
+
+    ''' <summary>
+    ''' Once every row has got a code, a further empty row takes the next new user.
+    ''' </summary>
+    Private Sub dtgUser_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dtgUser.CellEndEdit
+        Dim Tabelle As DataTable = TryCast(dtgUser.DataSource, DataTable)
+        If Tabelle IsNot Nothing AndAlso Tabelle.Select("Code IS NULL OR Code = ''").Length = 0 Then Tabelle.Rows.Add()
     End Sub
 
     Private Sub dtgSpalten_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgSpalten.CellClick

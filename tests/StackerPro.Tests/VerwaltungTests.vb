@@ -41,6 +41,7 @@ Public Class VerwaltungTests : Implements IDisposable
         Dim Reiter As String() = Nothing
         Dim Rot As Boolean
         Dim Admin As Object = Nothing
+        Dim Benutzerzeilen As String() = Nothing
         Using Uebersicht As New frmContainerUebersicht
             Uebersicht.Show()
             Assert.True(Uebersicht.btnEinstellungen.Enabled)
@@ -61,8 +62,12 @@ Public Class VerwaltungTests : Implements IDisposable
                                             f.dtgSpalten.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colSpaltenName").Value) = "colKunde").Cells("colSpaltenTitel").Value = "Spediteur"
                                             Uebersicht.dtgStacker.Columns("colKunde").Width = 333
                                             Klicken(f.btnSpaltenbreite)
-                                            ' A new user whose Admin box was not touched; the grid's empty new row stays behind it.
-                                            CType(f.dtgUser.DataSource, DataTable).Rows.Add(Nothing, "2000", "Fahrer")
+                                            ' A new user typed into the grid's empty row, Admin box not touched; a further empty row follows it.
+                                            f.TabControl1.SelectedTab = f.tabUser
+                                            Eintippen(f.dtgUser, 1, "colCode", "2000")
+                                            Eintippen(f.dtgUser, 1, "colName", "Fahrer")
+                                            f.dtgUser.CurrentCell = f.dtgUser.Rows(0).Cells("colCode")
+                                            Benutzerzeilen = f.dtgUser.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colCode").Value & "")).ToArray
                                             f.btnBestaetigt.PerformClick()
                                         End Sub)
             Uebersicht.btnEinstellungen.PerformClick()
@@ -77,6 +82,7 @@ Public Class VerwaltungTests : Implements IDisposable
         Assert.Contains("tabSamba", Reiter)
         Assert.True(Rot)
         Assert.Equal(Of Object)(True, Admin)
+        Assert.Equal({"1000", "2000", ""}, Benutzerzeilen)
         Assert.Equal(2L, Wert("SELECT count(*) FROM Userliste"))
 
         Einstellungen.Reload()
@@ -109,6 +115,17 @@ Public Class VerwaltungTests : Implements IDisposable
         Loop
         CType(Seite.Parent, TabControl).SelectedTab = CType(Seite, TabPage)
         Knopf.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Text typed into a grid cell: the cell becomes current, is edited and the edit ends.
+    ''' </summary>
+    Private Shared Sub Eintippen(Grid As DataGridView, Zeile As Integer, Spalte As String, Text As String)
+        Grid.Focus()
+        Grid.CurrentCell = Grid.Rows(Zeile).Cells(Spalte)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = Text
+        Grid.EndEdit()
     End Sub
 
     Private Shared Sub Inhaltsklick(Grid As DataGridView, Spalte As String, Zeile As Integer)
