@@ -505,9 +505,10 @@ Public Class Container
 
             Änderung = Änderung & " WHERE ID = @ID;"
 
-            ' Taken from clsHelpers.getDate on every save, even when Erledigt is False. The
-            ' DatumErledigt property is never written.
-            CMDValues.Add("@DatumErledigt", clsHelpers.getDate())
+            ' Set from clsHelpers.getDate when a job is first saved as done; a stored date is kept,
+            ' and a job that is not done has none.
+            If _Erledigt AndAlso _DatumErledigt = Nothing Then _DatumErledigt = clsHelpers.getDate()
+            CMDValues.Add("@DatumErledigt", If(_Erledigt, CObj(_DatumErledigt), DBNull.Value))
             If _GewichtManuell Then
                 CMDValues.Add("@GewichtManuell", "True")
             Else

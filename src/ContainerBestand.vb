@@ -32,9 +32,8 @@ Public Class ContainerBestand
 
             CMDValues.Add("@Reeder", _Reeder)
             Datenbank.StartTransaction()
-            ' LIKE treats % and _ in Reeder as wildcards, so such characters match more than one
-            ' line.
-            Datenbank.ExecuteWithParametersWithoutDatareader("DELETE FROM Bestand WHERE Reeder like @Reeder", CMDValues)
+            ' Only this line's rows, matched exactly.
+            Datenbank.ExecuteWithParametersWithoutDatareader("DELETE FROM Bestand WHERE Reeder = @Reeder", CMDValues)
             CMDValues.Clear()
 
             For Each strValues In _ContainerID

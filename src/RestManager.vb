@@ -100,10 +100,11 @@ Public Class RestManager : Implements IDisposable
             JsonData = JsonConvert.DeserializeObject(Of TrueConnectRest)(data)
         Catch ex As Exception
             Console.WriteLine(ex.ToString())
+            JsonData = Nothing
         End Try
 
-        ' Gewicht anzeigen
-        DisplayGewicht()
+        ' Gewicht anzeigen; an unreadable or empty response is no reading
+        If Not IsNothing(JsonData) Then DisplayGewicht()
 
     End Sub
 
@@ -144,8 +145,7 @@ Public Class RestManager : Implements IDisposable
 
 
             DisplayData()
-            ' If deserialization throws, JsonData keeps the previous reading, so the last weight
-            ' stays displayed.
+            ' If deserialization throws or gives nothing, no weight is displayed for this poll.
             ParseData(pResponse.Content)
         Catch ex As Exception
             Console.WriteLine(ex.ToString())

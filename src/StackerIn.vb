@@ -163,6 +163,7 @@ Public Class StackerIn : Inherits Container
 
             SQL.StopTransaction()
         End Using
+        Return True
     End Function
 
 End Class

@@ -85,7 +85,7 @@ Public Class clsContainerInnencheckergbenis
                 End Try
             End If
         Else
-            InnencheckErgebnis = ""
+            Bemerkung = ""
         End If
     End Sub
 End Class

@@ -75,9 +75,9 @@ Public Class clsContainerStackerAnzeige
             ' record.
             If response.StatusCode = Net.HttpStatusCode.OK Then
                 Try
-                    ' An invalid body throws here and is swallowed, so ret keeps its defaults (ID
-                    ' 0, strings Nothing).
-                    ret = Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsContainerStackerAnzeige)(response.Content)
+                    ' An invalid body throws here and is swallowed, and an empty or null body gives
+                    ' Nothing, so ret keeps its defaults (ID 0, strings Nothing).
+                    ret = If(Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsContainerStackerAnzeige)(response.Content), ret)
                 Catch
                 End Try
             End If

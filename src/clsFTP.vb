@@ -11,6 +11,7 @@ Public Class clsFTP
     ''' </summary>
     Sub Start()
         Dim FTPThread As New Thread(AddressOf FTP_Transfer)
+        FTPThread.IsBackground = True
         FTPThread.Start()
     End Sub
 
@@ -92,6 +93,9 @@ Public Class clsFTP
                 If Datei.StartsWith(My.MySettings.Default.StackerID & "_") Then
                     If Datei.ToLower.EndsWith(".xml") OrElse _
                         Datei.ToLower.EndsWith(".zip") Then
+                        ' A name that resolves outside the inbox, such as one containing
+                        ' "..\", is skipped and stays on the server.
+                        If Not clsREST.IsInFolder(clsHelpers.GetLocalIn, Path.Combine(clsHelpers.GetLocalIn, "." & Datei)) Then Continue For
                         'Daten abholen
                         If .Download(My.MySettings.Default.FTPVerzOut & "/" & Datei, Path.Combine(clsHelpers.GetLocalIn, "." & Datei)) Then
                             'löschen

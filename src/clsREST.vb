@@ -15,6 +15,7 @@ Public Class clsREST
     Public Sub Start()
         Dim workThread As Threading.Thread
         workThread = New Threading.Thread(AddressOf REST_Transfer)
+        workThread.IsBackground = True
         workThread.Start()
     End Sub
 
@@ -131,7 +132,7 @@ Public Class clsREST
     ''' The appended separator stops "C:\in" from matching "C:\inbox\a.zip". An empty baseDir means
     ''' the current directory.
     ''' </summary>
-    Private Shared Function IsInFolder(baseDir As String, candidate As String) As Boolean
+    Friend Shared Function IsInFolder(baseDir As String, candidate As String) As Boolean
         Dim sBase = Path.GetFullPath(If(String.IsNullOrEmpty(baseDir), ".", baseDir))
         If Not sBase.EndsWith(Path.DirectorySeparatorChar.ToString) Then sBase &= Path.DirectorySeparatorChar
         Dim sFull = Path.GetFullPath(candidate)

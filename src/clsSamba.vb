@@ -7,6 +7,7 @@ Public Class clsSamba
 
     Public Sub Start()
         Dim tr As New System.Threading.Thread(AddressOf Samba_Transfer)
+        tr.IsBackground = True
         tr.Start()
     End Sub
 
@@ -56,7 +57,7 @@ Public Class clsSamba
                 If Val(My.Settings.SambaIntervall) > 0 Then
                     ' SambaIntervall is in minutes, e.g. 5 gives 300000 ms; zero or non-numeric
                     ' falls back to one minute.
-                    System.Threading.Thread.Sleep(My.Settings.SambaIntervall * 60 * 1000)
+                    System.Threading.Thread.Sleep(CInt(Val(My.Settings.SambaIntervall) * 60 * 1000))
                 Else
                     System.Threading.Thread.Sleep(60000)
                 End If

@@ -7,6 +7,7 @@ Public Class clssFTP
 
   Sub Start()
     Dim oth As New Thread(AddressOf sFTP_Transfer)
+    oth.IsBackground = True
     oth.Start()
   End Sub
 
@@ -75,7 +76,7 @@ Public Class clssFTP
         If Val(My.Settings.sFTPIntervall) > 0 Then
           ' The interval is in minutes, e.g. 2.5 gives 150000 ms. Zero, empty or non-numeric falls
           ' back to 60 s.
-          Thread.Sleep(CInt(CDbl(My.Settings.sFTPIntervall) * 60 * 1000))
+          Thread.Sleep(CInt(Val(My.Settings.sFTPIntervall) * 60 * 1000))
         Else
           Thread.Sleep(60000)
         End If
@@ -99,7 +100,9 @@ Public Class clssFTP
         If strFile.StartsWith(My.Settings.StackerID & "_") And (strFile.ToLower.EndsWith(".xml") Or strFile.ToLower.EndsWith(".zip")) Then
           ' Saved with a leading dot so the file is only picked up once the rename step in
           ' sFTP_Transfer strips it. The server copy is deleted only when Download reports
-          ' success.
+          ' success. A name that resolves outside the inbox, such as one containing "..\", is
+          ' skipped and stays on the server.
+          If Not clsREST.IsInFolder(clsHelpers.GetLocalIn, IO.Path.Combine(clsHelpers.GetLocalIn, "." & strFile)) Then Continue For
           If oFtp.Download(My.Settings.sFTPVerzOut & "/" & strFile, IO.Path.Combine(clsHelpers.GetLocalIn, "." & strFile)) Then
             oFtp.Del(My.Settings.sFTPVerzOut & "/" & strFile)
           End If

@@ -7,6 +7,8 @@ Public Class frmContainerDetails
     Private _oskProcess As Process
     Private _iLetztesGewicht As Double = 0
     Private bContainerSet As Boolean = False
+    ' The ID box's text at the last completion check; only a longer text is completed.
+    Private _LetzteEingabe As String = ""
 
     Public Sub New()
 
@@ -221,10 +223,10 @@ Public Class frmContainerDetails
                 _Container.Erledigt = True
 
             End If
-            ' Save is tried up to 12 times while i counts to 11; DoEvents keeps the screen
+            ' Save is tried up to 11 times while i counts to 11; DoEvents keeps the screen
             ' responsive between tries. If every try fails, i ends at 11, no StackerOut row is
             ' written and the form stays open.
-            While Not _Container.Save(False) AndAlso i <= 10
+            While i <= 10 AndAlso Not _Container.Save(False)
                 i = i + 1
                 System.Windows.Forms.Application.DoEvents() 'die GUI weiterlaufen lassen
             End While
@@ -423,11 +425,14 @@ Public Class frmContainerDetails
             End While
             Sql.DataReader.Close()
         End Using
+        Dim bLaenger As Boolean = txtContainerID.Text.Length > _LetzteEingabe.Length
+        _LetzteEingabe = txtContainerID.Text
         Select Case Liste.Count
             Case 1
                 ' Setting Text raises TextChanged again, so the prefix keeps growing one character
-                ' per round while only one continuation exists.
-                txtContainerID.Text = Liste(0)
+                ' per round while only one continuation exists. A deleted character is not added
+                ' again.
+                If bLaenger Then txtContainerID.Text = Liste(0)
         End Select
         ' Put the caret at the end so further typing appends to the completed prefix.
         txtContainerID.Select(txtContainerID.Text.Length, 0)
@@ -524,7 +529,7 @@ Public Class frmContainerDetails
         Dim f As New frmTextEingaben(frmTextEingaben.eTyp.Container, _Container.Reeder, _Container.ISO_Code, My.Settings.NichtHeuteAngeliefert, _Container.Gefahrgut)
         f.PlatzTextbox = txtContainerID
         Dim i = f.ShowDialog()
-        If i Then
+        If i = DialogResult.OK Then
             bContainerSet = True
         End If
     End Sub

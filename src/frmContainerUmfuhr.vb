@@ -109,25 +109,29 @@ Public Class frmContainerUmfuhr
         ' The colours are saved so they can be restored after the spot dialog, during which both
         ' buttons are disabled and greyed.
         Dim bc1 As Color = Me.btnAbbruch.BackColor, bc2 As Color = Me.btnBestaetigt.BackColor
+        ' In forced mode the cancel button stays disabled afterwards.
+        Dim bAbbruch As Boolean = btnAbbruch.Enabled
         btnAbbruch.Enabled = False
         btnBestaetigt.Enabled = False
         btnAbbruch.BackColor = Color.Gray
         btnBestaetigt.BackColor = Color.Gray
 
-        Dim frm As New frmTextEingaben(frmTextEingaben.eTyp.Stellplatz, "", "", False, Nothing)
-        frm.PlatzTextbox = txtStellplatzZiel
-        frm.ShowDialog()
+        Using frm As New frmTextEingaben(frmTextEingaben.eTyp.Stellplatz, "", "", False, Nothing)
+            frm.PlatzTextbox = txtStellplatzZiel
+            frm.ShowDialog()
+        End Using
 
-        btnAbbruch.Enabled = True
+        btnAbbruch.Enabled = bAbbruch
         btnBestaetigt.Enabled = True
         btnAbbruch.BackColor = bc1
         btnBestaetigt.BackColor = bc2
     End Sub
 
     Private Sub btnContainerSet_Click(sender As Object, e As EventArgs) Handles btnContainerSet.Click
-        Dim frm As New frmTextEingaben(frmTextEingaben.eTyp.ContainerOnline, "", "", False, Nothing)
-        frm.PlatzTextbox = txtContainerID
-        frm.ShowDialog()
+        Using frm As New frmTextEingaben(frmTextEingaben.eTyp.ContainerOnline, "", "", False, Nothing)
+            frm.PlatzTextbox = txtContainerID
+            frm.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>

@@ -20,7 +20,8 @@ Public Class frmProtokoll
     End Sub
 
     Private Sub dtgProtokoll_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgProtokoll.CellContentClick
-
+        ' RowIndex is -1 for a header click.
+        If e.RowIndex < 0 Then Exit Sub
         ' Matches on Index, not DisplayIndex, so columns the user drags to new positions still hit
         ' the right case.
         Select Case e.ColumnIndex
@@ -35,21 +36,23 @@ Public Class frmProtokoll
                 Lade_Protokoll()
 
             Case dtgProtokoll.Columns("colReaktivieren").Index
-                Dim FEntscheidung As New frmMeldungenEntscheidung(String.Format("Soll der Auftrag, mit dem Container {0}, reaktiviert werden?", dtgProtokoll.Rows(e.RowIndex).Cells("colContainer").Value))
-                Select Case FEntscheidung.ShowDialog()
-                    Case DialogResult.OK
-                        ' Passes FremdID, because the backup rows are looked up by that key.
-                        Reaktiviere_Auftrag(CInt(dtgProtokoll.Rows(e.RowIndex).Cells("colFremdID").Value))
+                Using FEntscheidung As New frmMeldungenEntscheidung(String.Format("Soll der Auftrag, mit dem Container {0}, reaktiviert werden?", dtgProtokoll.Rows(e.RowIndex).Cells("colContainer").Value))
+                    Select Case FEntscheidung.ShowDialog()
+                        Case DialogResult.OK
+                            ' Passes FremdID, because the backup rows are looked up by that key.
+                            Reaktiviere_Auftrag(CInt(dtgProtokoll.Rows(e.RowIndex).Cells("colFremdID").Value))
 
-                        Dim fContUmfuhr As New frmContainerUmfuhr(CStr(dtgProtokoll.Rows(e.RowIndex).Cells("colContainer").Value), True)
-                        fContUmfuhr.ShowDialog()
+                            Using fContUmfuhr As New frmContainerUmfuhr(CStr(dtgProtokoll.Rows(e.RowIndex).Cells("colContainer").Value), True)
+                                fContUmfuhr.ShowDialog()
+                            End Using
 
-                        ' The form closes after the relocation dialog instead of reloading the
-                        ' list.
-                        Me.Close()
-                    Case Else
-                        Exit Select
-                End Select
+                            ' The form closes after the relocation dialog instead of reloading the
+                            ' list.
+                            Me.Close()
+                        Case Else
+                            Exit Select
+                    End Select
+                End Using
 
 
         End Select

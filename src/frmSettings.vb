@@ -82,8 +82,8 @@ Public Class frmSettings
         My.Settings.GefahrgutSpalteAnzeigen = Me.chkGefahrgut.Checked
 
         My.Settings.SerialPort = Me.txtSerialPort.Text
-        ' BaudRate, DataBits, FTPIntervall and sFTPPort must hold whole numbers. CInt throws
-        ' otherwise and the save stops partway.
+        ' BaudRate, DataBits, FTPIntervall and sFTPPort hold numbers, as EingabeOK has checked;
+        ' CInt rounds a fraction.
         My.Settings.BaudRate = CInt(Me.txtBaudRate.Text)
         My.Settings.Parity = Me.txtParity.Text
         My.Settings.StopBits = Me.txtStopBits.Text
@@ -240,15 +240,18 @@ Public Class frmSettings
     End Sub
 
     Private Function EingabeOK() As Boolean
-        With txtFTPIntervall
-            .BackColor = SystemColors.Window
-            .ForeColor = SystemColors.WindowText
-            If Not IsNumeric(.Text) Then
-                .BackColor = Color.Red
-                .ForeColor = Color.White
-                Return False
-            End If
-        End With
+        ' The fields that Speichere_Daten converts with CInt.
+        For Each Feld As TextBox In {txtFTPIntervall, txtBaudRate, txtDataBits, txtsFTPPort}
+            With Feld
+                .BackColor = SystemColors.Window
+                .ForeColor = SystemColors.WindowText
+                If Not IsNumeric(.Text) Then
+                    .BackColor = Color.Red
+                    .ForeColor = Color.White
+                    Return False
+                End If
+            End With
+        Next
 
         Dim IsAdmin As Boolean = False
         With dtgUser

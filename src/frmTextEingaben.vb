@@ -178,7 +178,7 @@ Public Class frmTextEingaben
                 request.AddUrlSegment("Stacker", My.Settings.StackerID)
 
                 ' The callback runs off the UI thread; Lade_ContainerDatenAsync relies on
-                ' AddButton and Hide_Warten marshalling back through Invoke.
+                ' Show_Buttons and Hide_Warten marshalling back through Invoke.
                 client.ExecuteAsync(request, Sub(response)
                                                  ' On any other status the cache keeps its previous
                                                  ' entries and those are shown.
@@ -204,7 +204,7 @@ Public Class frmTextEingaben
 
                                              End Sub)
             Else
-                ' Served from cache, the work still runs on a task, so both paths add buttons the
+                ' Served from cache, the work still runs on a task, so both paths build buttons the
                 ' same way, through Invoke.
                 Dim oTask As New System.Threading.Tasks.Task(Sub()
                                                                  Lade_ContainerDatenAsync()
@@ -243,6 +243,8 @@ Public Class frmTextEingaben
 
     Private Sub Show_Warten()
         If IsNothing(formWarten) Then Exit Sub
+        ' Hide_Warten has closed (and so disposed) the wait form of an earlier load.
+        If formWarten.IsDisposed Then formWarten = New frmWarten
         formWarten.Show()
         Application.DoEvents()
 
@@ -250,6 +252,12 @@ Public Class frmTextEingaben
     End Sub
 
     Private Sub Show_Buttons()
+        ' After an online load this runs on a worker thread, so the whole rebuild is sent to the
+        ' UI thread.
+        If flpButtons.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf Show_Buttons))
+            Exit Sub
+        End If
         'Buttons entfernen
         For Each oButton In _Buttons
             oButton.Dispose()
@@ -370,8 +378,8 @@ Public Class frmTextEingaben
     Private Delegate Sub StringArgReturningVoidDelegate(sString As String)
 
     Private Sub AddButton(sString As String)
-        ' Show_Buttons can run on a worker thread after an online load, so button creation is sent
-        ' to the UI thread.
+        ' A call from a worker thread is sent to the UI thread (Show_Buttons already sends itself
+        ' there).
         If flpButtons.InvokeRequired Then
             Dim d As New StringArgReturningVoidDelegate(AddressOf AddButton)
             Me.Invoke(d, New Object() {sString})
@@ -407,8 +415,10 @@ Public Class frmTextEingaben
         Do Until bEnd
             newFontSize = newFontSize + FontSteps
 
-            Dim NewFont As New Font(tempButton.Font.Name, newFontSize)
-            Dim textSize As Size = TextRenderer.MeasureText(tempButton.Text, NewFont)
+            Dim textSize As Size
+            Using NewFont As New Font(tempButton.Font.Name, newFontSize)
+                textSize = TextRenderer.MeasureText(tempButton.Text, NewFont)
+            End Using
 
             If textSize.Height >= tempButton.Height OrElse textSize.Width >= tempButton.Width OrElse tempButton.Height = 0 OrElse tempButton.Width = 0 OrElse newFontSize > ButtonFontSize Then
                 bEnd = True
@@ -423,7 +433,9 @@ Public Class frmTextEingaben
         If newFontSize >= 0 Then
             ' A loop that ends by passing the limit, at 21, is clamped back to 20.25.
             If newFontSize > ButtonFontSize Then newFontSize = ButtonFontSize
+            Dim AlteFont As Font = tempButton.Font
             tempButton.Font = New Font(tempButton.Font.Name, newFontSize)
+            AlteFont.Dispose()
         End If
     End Sub
 
@@ -524,6 +536,7 @@ Public Class frmTextEingaben
             ' PlatzTextbox must be set by the caller before the dialog is confirmed; it is the
             ' only place the result goes.
             PlatzTextbox.Text = txtStellplatzZiel.Text
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
     End Sub

@@ -37,7 +37,7 @@ Public Module mdlErrorHandling
                 g.CopyFromScreen(left, top, 0, 0, screenImage.Size)
                 Dim cursorImage = CaptureCursor(x, y)
                 If cursorImage IsNot Nothing Then
-                    g.DrawImage(cursorImage, x, y)
+                    g.DrawImage(cursorImage, x - left, y - top)
                     cursorImage.Dispose()
                 End If
 
@@ -136,8 +136,8 @@ Public Module mdlErrorHandling
         errormessage &= "        GC TotalMemory: " & System.GC.GetTotalMemory(True) & " bytes" & vbNewLine
         errormessage &= "StackTrace: " & sourceException.StackTrace & vbNewLine
 
-        For i = 0 To sourceException.Data.Count - 1
-            errormessage &= "Data " & CStr(i) & ": " & sourceException.Data(i) & vbNewLine
+        For Each Eintrag As Collections.DictionaryEntry In sourceException.Data
+            errormessage &= "Data " & CStr(Eintrag.Key) & ": " & CStr(Eintrag.Value) & vbNewLine
         Next
 
         errormessage &= "HelpLink: " & sourceException.HelpLink & vbNewLine
@@ -176,6 +176,7 @@ Public Module mdlErrorHandling
             End Try
 
             sc.Host = "smtp.1und1.de"
+            sc.EnableSsl = True
             sc.UseDefaultCredentials = False
             sc.Credentials = nwc
             ' Any failure in this Try, including the send, writes the report to the log file

@@ -9,7 +9,7 @@ Public NotInheritable Class splashScreen
 
     Sub New()
         ' Runs before InitializeComponent, so any other running copy is ended before this window
-        ' is built. Every process with the same name except this one is killed.
+        ' is built. Every process with the same name in this session except this one is killed.
         check_prev_instance()
 
 
@@ -22,9 +22,14 @@ Public NotInheritable Class splashScreen
         Dim me_p As Process = Process.GetCurrentProcess()
         Dim all_p() As Process = Process.GetProcessesByName(me_p.ProcessName)
         For Each p As Process In all_p
-            ' GetProcessesByName also returns the current process, so it is skipped by Id.
+            ' GetProcessesByName also returns the current process, so it is skipped by Id. Copies
+            ' of other sessions (users) are left running; one that has ended meanwhile is skipped.
             If me_p.Id <> p.Id Then
-                p.Kill()
+                Try
+                    If p.SessionId = me_p.SessionId Then p.Kill()
+                Catch ex As Exception
+                    Console.WriteLine(ex.ToString)
+                End Try
             End If
         Next
     End Sub

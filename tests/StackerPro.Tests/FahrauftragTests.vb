@@ -124,6 +124,12 @@ Public Class FahrauftragTests
         Details.btnBestaetigt.PerformClick()
         Assert.True(Details.IsDisposed)
         Assert.Equal(25500.0, CDbl(Wert("SELECT GewichtIst FROM Container WHERE ID = " & ID)))
+        ' Saving the done job again keeps its completion date.
+        Ausfuehren("UPDATE Container SET DatumErledigt = '2026-01-02 03:04:05' WHERE ID = " & ID)
+        Dim Erneut As New Container
+        Erneut.Load(ID)
+        Assert.True(Erneut.Save())
+        Assert.Equal("2026-01-02 03:04:05", Wert("SELECT DatumErledigt FROM Container WHERE ID = " & ID))
     End Sub
 
     Private Shared Function Auswahl(Reeder As String, NichtHeuteAngeliefert As Boolean, Gefahrgut As Boolean?) As List(Of String)
@@ -150,15 +156,25 @@ Public Class FahrauftragTests
 
     ''' <summary>
     ''' Typing in the ID box of a job without container completes a prefix that only one stock
-    ''' container continues; the spot picker narrows as buttons are pressed.
+    ''' container continues, and a container picker closed with Abbruch records no assignment; the
+    ''' spot picker narrows as buttons are pressed, and with no spots at all "<=" loads again.
     ''' </summary>
     <Fact>
     Public Sub Eingabe_ergaenzt_Container_und_Stellplatzauswahl_verengt_sich()
+        Einstellungen.WaagenSchnittstelle = "keine"
         Using Details As New frmContainerDetails(Neuer_Auftrag(""))
             Details.Show()
             Details.txtContainerID.Text = "MSKU7"
             Assert.Equal("MSKU7654321", Details.txtContainerID.Text)
+            Beim_Dialog(Of frmTextEingaben)(Sub(Auswahl) Auswahl.btnAbbruch.PerformClick())
+            Details.btnContainerSet.PerformClick()
+            Details.txtGewichtTatsaechlich.Text = "20000"
+            Details.txtStellplatzZiel.Text = "B02"
+            Details.btnBestaetigt.PerformClick()
+            Assert.True(Details.IsDisposed)
         End Using
+        Assert.Equal("MSKU7654321", Wert("SELECT ContainerID FROM Container"))
+        Assert.Equal(0L, Wert("SELECT count(*) FROM CONTAINER_Zugewiesen"))
         Using Picker As New frmTextEingaben(frmTextEingaben.eTyp.Stellplatz)
             Picker.Show()
             Dim Beschriftungen = Function() Picker.flpButtons.Controls.Cast(Of Control).Select(Function(b) b.Text).ToArray
@@ -166,6 +182,12 @@ Public Class FahrauftragTests
             Picker.flpButtons.Controls.Cast(Of Button).First(Function(b) b.Text = "B0").PerformClick()
             Assert.Equal("B0", Picker.txtStellplatzZiel.Text)
             Assert.Equal({"1", "2", "<="}, Beschriftungen())
+        End Using
+        Ausfuehren("DELETE FROM Stellplaetze")
+        Using Picker As New frmTextEingaben(frmTextEingaben.eTyp.Stellplatz)
+            Picker.Show()
+            Picker.flpButtons.Controls.Cast(Of Button).Single().PerformClick()
+            Assert.Equal("<=", Picker.flpButtons.Controls.Cast(Of Button).Single().Text)
         End Using
     End Sub
 End Class

@@ -50,7 +50,7 @@ Public Class ImportExportTests
 
     ''' <summary>
     ''' The root element picks the class; a job with the same FremdID replaces the old one, Loeschen
-    ''' and ContainerRemove remove it; stock and spot lists replace theirs; zip entries count like
+    ''' and ContainerRemove remove it; a stock list replaces only its own line's stock, a spot list the spots; zip entries count like
     ''' files; a file whose name begins with a dot is left alone, a broken one stays; GotData follows
     ''' a pass that imported something.
     ''' </summary>
@@ -65,9 +65,10 @@ Public Class ImportExportTests
         File.WriteAllText(Path.Combine(Eingang, "a3.xml"), Auftrag(3, "MSK"))
         File.WriteAllText(Path.Combine(Eingang, ".a9.xml"), Auftrag(9, "MSK"))
         File.WriteAllText(Path.Combine(Eingang, "kaputt.xml"), "<StackerIn><ID>5</I")
-        Ausfuehren("INSERT INTO Bestand (Reeder, ContainerID) VALUES ('MSK', 'ALT0000001'), ('HLC', 'HLCU0000001')")
+        Ausfuehren("INSERT INTO Bestand (Reeder, ContainerID) VALUES ('MSK', 'ALT0000001'), ('HLC', 'HLCU0000001'), ('CMA-CGM', 'CMAU0000001')")
         Using Archiv As New ZipFile
             Archiv.AddEntry("bestand.xml", Als_XML(New ContainerBestand With {.Reeder = "MSK", .ContainerID = New List(Of String) From {"MSKU1234565", "MSKU7654321"}}))
+            Archiv.AddEntry("bestand2.xml", Als_XML(New ContainerBestand With {.Reeder = "CMA_CGM", .ContainerID = New List(Of String) From {"CMAU7777777"}}))
             Archiv.AddEntry("plaetze.xml", Als_XML(New List(Of Stellplaetze) From {New Stellplaetze With {.Stellplatz = "B01"}, New Stellplaetze With {.Stellplatz = "B02"}}))
             Archiv.Save(Path.Combine(Eingang, "listen.zip"))
         End Using
@@ -75,7 +76,7 @@ Public Class ImportExportTests
 
         Assert.Equal(3L, Wert("SELECT count(*) FROM Container"))
         Assert.Equal("True", Wert("SELECT Gefahrgut FROM Container WHERE FremdID = 1"))
-        Assert.Equal(New Object() {"HLCU0000001", "MSKU1234565", "MSKU7654321"}, Werte("SELECT ContainerID FROM Bestand ORDER BY ContainerID"))
+        Assert.Equal(New Object() {"CMAU0000001", "CMAU7777777", "HLCU0000001", "MSKU1234565", "MSKU7654321"}, Werte("SELECT ContainerID FROM Bestand ORDER BY ContainerID"))
         Assert.Equal(New Object() {"B01", "B02"}, Werte("SELECT Stellplatz FROM Stellplaetze ORDER BY Stellplatz"))
         Assert.Equal({".a9.xml", "kaputt.xml"}, Directory.GetFiles(Eingang).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(d) d).ToArray)
 

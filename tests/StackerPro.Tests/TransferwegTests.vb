@@ -69,6 +69,14 @@ Public Class TransferwegTests : Implements IDisposable
     End Sub
 
     ''' <summary>
+    ''' The next pass comes after the route's interval, 0.05 minutes (3 s) with a decimal point.
+    ''' </summary>
+    Private Sub Pruefe_naechste_Runde()
+        File.WriteAllText(Path.Combine(Wurzel, "out", "S1_53.xml"), "<StackerIn/>")
+        Assert.True(Warte_auf(Function() Not File.Exists(Path.Combine(Wurzel, "out", "S1_53.xml"))))
+    End Sub
+
+    ''' <summary>
     ''' Nothing moves while the route is not chosen or not licensed.
     ''' </summary>
     Private Sub Pruefe_Stillstand(Start As Action)
@@ -157,8 +165,10 @@ Public Class TransferwegTests : Implements IDisposable
         Pruefe_Stillstand(Sub() Call New clssFTP().Start())
 
         Einstellungen.sFTPHostKeyFingerprint = FTP_DLL.ClsSFTP.GetFingerprint("127.0.0.1", "stackersftp", "SftpTest1", Port)
+        Einstellungen.sFTPIntervall = "0.05"
         Call New clssFTP().Start()
         Pruefe_Austausch("in", "out")
+        Pruefe_naechste_Runde()
     End Sub
 
     Private Sub Wurzel_auf(Ordner As String)
@@ -176,8 +186,10 @@ Public Class TransferwegTests : Implements IDisposable
         Einstellungen.Transferweg = "Samba"
         Pruefe_Stillstand(Sub() Call New clsSamba().Start())
         clsHelpers.MyLizenz.Parameter.Samba = True
+        Einstellungen.SambaIntervall = "0.05"
         Call New clsSamba().Start()
         Pruefe_Austausch("in", "out")
+        Pruefe_naechste_Runde()
     End Sub
 
     ''' <summary>

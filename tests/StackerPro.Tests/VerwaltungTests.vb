@@ -30,8 +30,8 @@ Public Class VerwaltungTests : Implements IDisposable
     ''' An admin opens the settings from the overview: only the licensed route is offered, the
     ''' fields, a new user and the column layout (order moved, widths taken from the overview) are
     ''' saved and still there after reloading, and the overview shows the new layout. The user list
-    ''' shows the administrator ticked, stores the new user and not the grid's empty new row. A user
-    ''' who is no admin can't open them.
+    ''' shows the administrator ticked, stores the new user and not the grid's empty new row. A baud
+    ''' rate that is no number is refused. A user who is no admin can't open them.
     ''' </summary>
     <Fact>
     Public Sub Einstellungen_speichern_Felder_Benutzer_und_Spalten()
@@ -84,6 +84,14 @@ Public Class VerwaltungTests : Implements IDisposable
         Assert.Equal(Of Object)(True, Admin)
         Assert.Equal({"1000", "2000", ""}, Benutzerzeilen)
         Assert.Equal(2L, Wert("SELECT count(*) FROM Userliste"))
+        ' A baud rate that is no number is marked red and the dialog stays usable.
+        Using Dialog As New frmSettings
+            Dialog.Show()
+            Dialog.txtBaudRate.Text = "schnell"
+            Dialog.btnBestaetigt.PerformClick()
+            Assert.Equal(Color.Red, Dialog.txtBaudRate.BackColor)
+            Assert.True(Dialog.btnAbbruch.Enabled)
+        End Using
 
         Einstellungen.Reload()
         Assert.Equal("S7", Einstellungen.StackerID)
@@ -135,18 +143,24 @@ Public Class VerwaltungTests : Implements IDisposable
     ''' <summary>
     ''' The protocol lists a sent result; "erneut übertragen" queues it again; "reaktivieren"
     ''' restores the finished job from Container_Backup, queues the reactivation and forces a
-    ''' relocation of its container.
+    ''' relocation of its container, which can't be cancelled, also after picking the spot; a header
+    ''' click does nothing.
     ''' </summary>
     <Fact>
     Public Sub Protokoll_sendet_erneut_und_reaktiviert()
         Dim Job As New StackerIn With {.FremdID = 71, .Referenz = "R71", .Reeder = "MSK", .ContainerID = "MSKU1234565", .ContainerTyp = "20DV", .PlatzVon = "A01", .PlatzNach = "B01", .Kunde = ""}
-        Job.Save()
+        Assert.True(Job.Save())
         Ausfuehren("UPDATE Container SET Erledigt = 'True'")
         Using Ergebnis As New StackerOut
             Ergebnis.Load(CInt(Wert("SELECT ID FROM Container")))
             Ergebnis.Save()
         End Using
         Call New clsDatenExport().Exportieren()
+        ' A click on a button column's header (row -1, as Windows raises it) does nothing.
+        Using Protokoll As New frmProtokoll
+            Protokoll.Show()
+            GetType(frmProtokoll).GetMethod("dtgProtokoll_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Protokoll, {Protokoll.dtgProtokoll, New DataGridViewCellEventArgs(Protokoll.dtgProtokoll.Columns("colErneutUebertragen").Index, -1)})
+        End Using
 
         Dim Zeilen As Integer
         Dim Gesendet As Object = Nothing
@@ -160,8 +174,12 @@ Public Class VerwaltungTests : Implements IDisposable
                                              Inhaltsklick(f.dtgProtokoll, "colErneutUebertragen", 0)
                                              Beim_Dialog(Of frmMeldungenEntscheidung)(Sub(Frage)
                                                                                           Beim_Dialog(Of frmContainerUmfuhr)(Sub(Umfuhr)
+                                                                                                                                 Beim_Dialog(Of frmTextEingaben)(Sub(Platz)
+                                                                                                                                                                     Platz.txtStellplatzZiel.Text = "C01"
+                                                                                                                                                                     Platz.btnBestaetigt.PerformClick()
+                                                                                                                                                                 End Sub)
+                                                                                                                                 Umfuhr.btnStellplatz.PerformClick()
                                                                                                                                  Abbruch = Umfuhr.btnAbbruch.Enabled
-                                                                                                                                 Umfuhr.txtStellplatzZiel.Text = "C01"
                                                                                                                                  Umfuhr.btnBestaetigt.PerformClick()
                                                                                                                              End Sub)
                                                                                           Frage.btnBestaetigt.PerformClick()
