@@ -148,14 +148,14 @@ Public Class ContainerDaten
         End If
     End Sub
 
-    Private Sub ContainerEditieren_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ContainerDaten_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Zeige_ContainerDaten_an()
 
     End Sub
 
 
-    Private Sub Container_Anliefern_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub ContainerDaten_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
         Try
 
@@ -214,7 +214,7 @@ Public Class ContainerDaten
     ''' <summary>
     ''' KeyPreview lets the form see Escape even when a child control has focus.
     ''' </summary>
-    Private Sub Container_Anliefern_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub ContainerDaten_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 btnAbbruch.PerformClick()

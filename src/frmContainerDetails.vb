@@ -73,7 +73,7 @@ Public Class frmContainerDetails
     End Sub
 
 
-    Private Sub frmStacker_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmContainerDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If My.Settings.WaagenSchnittstelle = "REST" Then
             OpenREST()
         Else

@@ -88,7 +88,7 @@ Public Class frmContainerUmfuhr
     End Function
 
 
-    Private Sub frmContainerDetails_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmContainerUmfuhr_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         Select Case e.KeyCode
             ' KeyPreview lets the form see these keys first, so digit keys act as shortcuts.

@@ -53,7 +53,7 @@ Public Class frmSettings
     ''' The buttons are disabled before saving so a second click cannot start another save while
     ''' settings are being written.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles btnBestaetigt.Click
+    Private Sub btnBestaetigt_Click(sender As System.Object, e As System.EventArgs) Handles btnBestaetigt.Click
         If EingabeOK() Then
             btnAbbruch.Enabled = False
             btnBestaetigt.Enabled = False
@@ -272,7 +272,7 @@ Public Class frmSettings
         Return True
     End Function
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnAbbruch.Click
+    Private Sub btnAbbruch_Click(sender As System.Object, e As System.EventArgs) Handles btnAbbruch.Click
         Me.Close()
     End Sub
 

@@ -78,7 +78,7 @@ Public Class frmTextEingaben
     End Sub
 
 
-    Private Sub frmStellplatz_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmTextEingaben_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Select Case _Typ
             Case eTyp.Stellplatz
                 Me.Text = "Stellplatz"
@@ -459,7 +459,7 @@ Public Class frmTextEingaben
 
     End Sub
 
-    Private Sub frmStellplatz_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmTextEingaben_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             ' KeyPreview is on, so these keys reach the form even when a button has focus;
             ' Backspace is handled as confirm, like F12.
