@@ -228,8 +228,8 @@ Public Class ContainerDaten
                                 CInt(Screen.PrimaryScreen.WorkingArea.Height / 2 - Me.Height / 2))
     End Sub
 
-    Private Sub Textboxen_Sperren(ByVal ParentCotnrol)
-        For Each childControl As Control In ParentCotnrol.Controls
+    Private Sub Textboxen_Sperren(ByVal ParentControl)
+        For Each childControl As Control In ParentControl.Controls
             ' The cbo fields on this form are TextBoxes, so they are disabled too; MaskedTextBox
             ' derives from TextBoxBase, not TextBox, so txtCSC_Gueltig_Bis is not matched.
             If TypeOf childControl Is TextBox OrElse

@@ -72,7 +72,7 @@ Public Class RestManager : Implements IDisposable
     End Property
 
     ' Accepts the server certificate only if it validated without errors.
-    Function AcceptAllCertifications(ByVal sender As Object, ByVal certification As X509Certificate, ByVal chain As X509Chain, ByVal sslPolicyErrors As SslPolicyErrors) As Boolean
+    Function ValidateServerCertificate(ByVal sender As Object, ByVal certification As X509Certificate, ByVal chain As X509Chain, ByVal sslPolicyErrors As SslPolicyErrors) As Boolean
         Return sslPolicyErrors = SslPolicyErrors.None
     End Function
 
@@ -122,7 +122,7 @@ Public Class RestManager : Implements IDisposable
     Private Sub Rest_DataReceived()
         ' This callback is process-wide, so it governs every HTTPS request in the application, not
         ' only this client.
-        System.Net.ServicePointManager.ServerCertificateValidationCallback = New RemoteCertificateValidationCallback(AddressOf AcceptAllCertifications)
+        System.Net.ServicePointManager.ServerCertificateValidationCallback = New RemoteCertificateValidationCallback(AddressOf ValidateServerCertificate)
         Try
 
             Dim client As New RestClient(_URL)

@@ -16,12 +16,12 @@ Public Class clsFTP
     End Sub
 
     Private Sub FTP_Transfer()
-        Dim bNetzwerkTestCancel As Boolean
-        For Each TesterCancel In My.Application.CommandLineArgs
+        Dim bNetzwerkTest As Boolean
+        For Each arg In My.Application.CommandLineArgs
             ' Like without wildcards needs the whole trimmed argument to match. With it, runs
             ' repeat every second.
-            If TesterCancel.Trim Like "-NetzwerkTest" Then
-                bNetzwerkTestCancel = True
+            If arg.Trim Like "-NetzwerkTest" Then
+                bNetzwerkTest = True
             End If
         Next
 
@@ -69,7 +69,7 @@ Public Class clsFTP
                 End If
             End If
 
-            If bNetzwerkTestCancel Then
+            If bNetzwerkTest Then
                 Threading.Thread.Sleep(1000)
             ElseIf Val(My.MySettings.Default.FTPIntervall) > 0 Then
                 ' The interval is in minutes, e.g. 5 gives 300000 ms. Zero or a non-numeric value

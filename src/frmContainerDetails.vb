@@ -5,7 +5,7 @@ Public Class frmContainerDetails
     Private _rest As New RestManager
     Private _Container As New Container
     Private _oskProcess As Process
-    Private _iLetztesGewicht As Double = 0
+    Private _LetztesGewicht As Double = 0
     Private bContainerSet As Boolean = False
     ' The ID box's text at the last completion check; only a longer text is completed.
     Private _LetzteEingabe As String = ""
@@ -263,13 +263,13 @@ Public Class frmContainerDetails
             If _Container.Wiegen Then
 
                 If _Container.GewichtSoll > 0 Then
-                    Dim iWTolleranz As Double = _Container.GewichtSoll * 0.1      '10% Toleranz
+                    Dim Toleranz As Double = _Container.GewichtSoll * 0.1      '10% Toleranz
                     'Abweichung Soll<>Ist größer 10 Prozent
-                    If ((Val(.Text) > _Container.GewichtSoll + iWTolleranz OrElse Val(.Text) < _Container.GewichtSoll - iWTolleranz) AndAlso _iLetztesGewicht = 0) _
-                        OrElse clsHelpers.Abweichung(Val(.Text), _iLetztesGewicht) > 0.1 Then
+                    If ((Val(.Text) > _Container.GewichtSoll + Toleranz OrElse Val(.Text) < _Container.GewichtSoll - Toleranz) AndAlso _LetztesGewicht = 0) _
+                        OrElse clsHelpers.Abweichung(Val(.Text), _LetztesGewicht) > 0.1 Then
                         ' Keep the rejected weight, so the repeated weighing is compared with it
                         ' instead of the target.
-                        _iLetztesGewicht = Val(.Text)
+                        _LetztesGewicht = Val(.Text)
                         .BackColor = Color.Red
                         .ForeColor = Color.White
                         Dim f As New frmMeldung("NEU VERWIEGEN!" & vbCrLf & "GEWICHTSABWEICHUNG!")

@@ -6,10 +6,10 @@ Public Class frmProtokoll
         If (dtgProtokoll.IsCurrentCellInEditMode = False) Then
             Using d As New SQLite.clsSqLite
                 Dim SQLStatement As String = "select Uebertragungen.ID, ContainerID, Uebertragen_Am, Container.ID as ContID, Container.FremdID from Uebertragungen INNER JOIN Container ON Uebertragungen.ParentID = Container.ID ORDER BY Uebertragen_Am DESC"
-                Dim Dateset As DataSet = d.FillDatasetWithQueryWithParameters(SQLStatement, Nothing)
+                Dim ds As DataSet = d.FillDatasetWithQueryWithParameters(SQLStatement, Nothing)
 
                 Try
-                    dtgProtokoll.DataSource = (Dateset.Tables.Item(0))
+                    dtgProtokoll.DataSource = ds.Tables.Item(0)
                 Catch ex As Exception
                     Console.WriteLine(ex.ToString)
                 End Try

@@ -257,8 +257,8 @@ Public Class frmSettings
         With dtgUser
             ' The placeholder new row has no value, and CBool(Nothing) is False, so it never
             ' counts as admin.
-            For Each courantrow As DataGridViewRow In .Rows
-                If CBool(courantrow.Cells("colAdmin").Value) Then IsAdmin = True : Exit For
+            For Each row As DataGridViewRow In .Rows
+                If CBool(row.Cells("colAdmin").Value) Then IsAdmin = True : Exit For
             Next
         End With
 

@@ -161,7 +161,7 @@ Public Class frmTextEingaben
         Hide_Warten()
     End Sub
 
-    Private Sub Lade_ContianerAnzeige()
+    Private Sub Lade_ContainerAnzeige()
         If My.Settings.AbgleichRestUrl.Trim.Length > 0 Then
             Show_Warten()
 
@@ -230,7 +230,7 @@ Public Class frmTextEingaben
                 Case eTyp.Container
                     Lade_Container()
                 Case eTyp.ContainerOnline
-                    Lade_ContianerAnzeige()
+                    Lade_ContainerAnzeige()
                     ' The size is set after the load has started; the Resize handler centres the
                     ' larger window on the primary screen.
                     Me.Width = 979
@@ -576,7 +576,7 @@ Public Class frmTextEingaben
         If txtStellplatzZiel.Text.Trim.Length > 0 Then
             If (_Typ = eTyp.Container OrElse _Typ = eTyp.ContainerOnline) Then
                 ' This lookup runs on every text change, once per tapped button.
-                Using oCls As New clsContainerInnencheckergbenis(txtStellplatzZiel.Text)
+                Using oCls As New clsContainerInnencheckergebnis(txtStellplatzZiel.Text)
                     _Innencheckergebnis = oCls.InnencheckErgebnis
                     _Bemerkung = oCls.Bemerkung
                     Select Case oCls.InnencheckErgebnis

@@ -1,7 +1,7 @@
 Imports RestSharp
 Imports Newtonsoft.Json
 
-Public Class clsContainerInnencheckergbenis
+Public Class clsContainerInnencheckergebnis
     Implements System.IDisposable
 
     Private disposedValue As Boolean
@@ -46,7 +46,7 @@ Public Class clsContainerInnencheckergbenis
                 Try
                     ' Only InnencheckErgebnis is taken from the copy; malformed JSON is swallowed
                     ' and leaves the value at "".
-                    Dim x As clsContainerInnencheckergbenis = JsonConvert.DeserializeObject(Of clsContainerInnencheckergbenis)(response.Content)
+                    Dim x As clsContainerInnencheckergebnis = JsonConvert.DeserializeObject(Of clsContainerInnencheckergebnis)(response.Content)
                     InnencheckErgebnis = x.InnencheckErgebnis
                 Catch
                 End Try
@@ -79,7 +79,7 @@ Public Class clsContainerInnencheckergbenis
             Dim response = client.Execute(request)
             If response.StatusCode = Net.HttpStatusCode.OK Then
                 Try
-                    Dim x As clsContainerInnencheckergbenis = JsonConvert.DeserializeObject(Of clsContainerInnencheckergbenis)(response.Content)
+                    Dim x As clsContainerInnencheckergebnis = JsonConvert.DeserializeObject(Of clsContainerInnencheckergebnis)(response.Content)
                     Me.Bemerkung = x.Bemerkung
                 Catch
                 End Try
