@@ -1,6 +1,6 @@
 Public Class ContainerDaten
 
-    Private ReadOnly d As clsContainerStackerAnzeige = Nothing
+    Private ReadOnly Daten As clsContainerStackerAnzeige
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(e)
@@ -9,10 +9,9 @@ Public Class ContainerDaten
     Public Sub New(ByVal sTextContainer As String)
 
         InitializeComponent()
-        d = New clsContainerStackerAnzeige
-        ' d holds whatever LadeByContainerID returns; if that is Nothing, the display step shows
-        ' nothing.
-        d = clsContainerStackerAnzeige.LadeByContainerID(sTextContainer)
+        ' Daten holds whatever LadeByContainerID returns; if that is Nothing, the display step
+        ' shows nothing.
+        Daten = clsContainerStackerAnzeige.LadeByContainerID(sTextContainer)
     End Sub
 
     Private Sub btnAbbruch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbbruch.Click
@@ -20,8 +19,8 @@ Public Class ContainerDaten
     End Sub
     Private Sub Zeige_ContainerDaten_an()
 
-        If Not IsNothing(d) Then
-            With d
+        If Not IsNothing(Daten) Then
+            With Daten
 
                 txtContainerNR.Text = .ContainerNR
                 cboTyp.Text = .Typ
@@ -143,7 +142,7 @@ Public Class ContainerDaten
                 ' form to the visible panels.
                 Maske_Steuern()
                 ' Shows day.month.year and 24-hour time.
-                lblStand.Text = String.Format("Stand: {0:dd.MM.yyyy HH:mm}", d.Aktualisiert)
+                lblStand.Text = String.Format("Stand: {0:dd.MM.yyyy HH:mm}", Daten.Aktualisiert)
             End With
         End If
     End Sub

@@ -6,15 +6,13 @@ Public Class Reaktiviert : Implements IDisposable
     Public Function SerializeXML() As String
         Dim serializer As New XmlSerializer(Me.GetType)
         Dim ns As New XmlSerializerNamespaces
-        Dim stringWriter As String = ""
         ' Stops the serializer writing the default xsi and xsd namespace declarations on the root
         ' element.
         ns.Add("", "")
         Using writer As New Utf8StringWriter()
             serializer.Serialize(writer, Me, ns)
-            stringWriter = writer.ToString()
+            Return writer.ToString()
         End Using
-        Return stringWriter
     End Function
 
     Public Function save() As Boolean

@@ -1,5 +1,4 @@
 Imports RestSharp
-Imports RestSharp.Extensions.MonoHttp
 Imports RestSharp.Authenticators
 Imports System.Net
 Imports Newtonsoft.Json

@@ -37,15 +37,12 @@ Public Class StackerIn : Inherits Container
         Dim serializer As XmlSerializer = New XmlSerializer(Me.GetType)
         ' Add an empty namespace and empty value
         Dim ns As XmlSerializerNamespaces = New XmlSerializerNamespaces
-        Dim sRueckgabe As String
 
         ns.Add("", "")
         Using Str As Utf8StringWriter = New Utf8StringWriter
             serializer.Serialize(Str, Me, ns)
-            sRueckgabe = Str.ToString
+            Return Str.ToString
         End Using
-
-        Return sRueckgabe
 
     End Function
     ''' <summary>

@@ -35,11 +35,11 @@ Public Class StackerOut : Inherits Container : Implements IDisposable
     End Function
     Public Overrides Function ShouldSerializeGewichtManuell() As Boolean
         ' GewichtManuell is written only when it is True.
-        Return If(Me.GewichtManuell = True, True, False)
+        Return Me.GewichtManuell
     End Function
     Public Overrides Function ShouldSerializeTara() As Boolean
         ' Tara is written only when positive; zero or negative values are omitted.
-        Return If(Me.Tara > 0.0, True, False)
+        Return Me.Tara > 0.0
     End Function
     Private _StackerID As String
     Public Property StackerID() As String
@@ -73,16 +73,13 @@ Public Class StackerOut : Inherits Container : Implements IDisposable
         Dim serializer As XmlSerializer = New XmlSerializer(Me.GetType)
         ' Add an empty namespace and empty value
         Dim ns As XmlSerializerNamespaces = New XmlSerializerNamespaces
-        Dim sRueckgabe As String
         ' The empty prefix mapping stops the serializer from adding xsi and xsd namespace
         ' declarations to the root element.
         ns.Add("", "")
         Using Str As Utf8StringWriter = New Utf8StringWriter
             serializer.Serialize(Str, Me, ns)
-            sRueckgabe = Str.ToString
+            Return Str.ToString
         End Using
-
-        Return sRueckgabe
     End Function
 
     Public Overrides Function Save(Optional bAktualisieren As Boolean = False) As Boolean

@@ -27,13 +27,11 @@ Public Class Umfuhr : Implements IDisposable
     Public Function SerializeXML() As String
         Dim serializer As New XmlSerializer(Me.GetType)
         Dim ns As New XmlSerializerNamespaces
-        Dim stringWriter As String = ""
         ns.Add("", "")
         Using writer As New Utf8StringWriter()
             serializer.Serialize(writer, Me, ns)
-            stringWriter = writer.ToString()
+            Return writer.ToString()
         End Using
-        Return stringWriter
     End Function
 
 #Region "IDisposable Support"

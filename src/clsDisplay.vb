@@ -242,17 +242,14 @@ Public Class clsDisplay
         Fuelle_Daten()
 
         Dim xmlSerializer As XmlSerializer = New XmlSerializer(Me.GetType)
-        Dim XML As String
         Dim xns As XmlSerializerNamespaces = New XmlSerializerNamespaces
         ' An empty prefix and namespace stop the serializer from adding the xsi and xsd namespace
         ' declarations to the root element.
         xns.Add("", "")
         Using sww As Utf8StringWriter = New Utf8StringWriter
             xmlSerializer.Serialize(sww, Me, xns)
-            XML = sww.ToString
+            Return sww.ToString
         End Using
-
-        Return XML
     End Function
 
     ''' <summary>

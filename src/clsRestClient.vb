@@ -47,7 +47,7 @@ Public Class clsRestClient
         ' Only a 200 writes the file. WriteAllText overwrites any existing sFile, and any other
         ' status leaves it untouched.
         If response.StatusCode = Net.HttpStatusCode.OK Then
-            File.WriteAllText(sFile, response.Content.ToString)
+            File.WriteAllText(sFile, response.Content)
             Return True
         End If
         Return False

@@ -386,17 +386,17 @@ Public Class frmContainerDetails
     Private Sub Demo_Gewicht_Simulation()
         ' Static keeps one Random across ticks instead of reseeding it on every call.
         Static Rnd As New Random
-        Dim i As Double
+        Dim Bruttogewicht As Double
 
         If Val(txtGewichtErwartet.Text) > 0 Then
             ' Random.Next takes Integers, so the Double bounds are converted and the upper bound
             ' is exclusive. Example: an expected weight of 20000 gives 18000 to 21999.
-            i = Rnd.Next(Val(txtGewichtErwartet.Text) * 0.9, Val(txtGewichtErwartet.Text) * 1.1)
+            Bruttogewicht = Rnd.Next(Val(txtGewichtErwartet.Text) * 0.9, Val(txtGewichtErwartet.Text) * 1.1)
         Else
-            i = Rnd.Next(My.Settings.MinWeight, My.Settings.MaxWeight)
+            Bruttogewicht = Rnd.Next(My.Settings.MinWeight, My.Settings.MaxWeight)
         End If
         ' The display shows the simulated gross weight minus the current tare.
-        txtGewicht.Text = i - Val(txtTara.Text)
+        txtGewicht.Text = Bruttogewicht - Val(txtTara.Text)
     End Sub
 
     Private Sub txtContainerID_TextChanged(sender As Object, e As EventArgs) Handles txtContainerID.TextChanged
@@ -528,8 +528,7 @@ Public Class frmContainerDetails
     Private Sub btnContainerSet_Click(sender As Object, e As EventArgs) Handles btnContainerSet.Click
         Dim f As New frmTextEingaben(frmTextEingaben.eTyp.Container, _Container.Reeder, _Container.ISO_Code, My.Settings.NichtHeuteAngeliefert, _Container.Gefahrgut)
         f.PlatzTextbox = txtContainerID
-        Dim i = f.ShowDialog()
-        If i = DialogResult.OK Then
+        If f.ShowDialog() = DialogResult.OK Then
             bContainerSet = True
         End If
     End Sub

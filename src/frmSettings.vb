@@ -117,7 +117,7 @@ Public Class frmSettings
 
         My.Settings.AbgleichRestUrl = Me.txtAbgleichRest_URL.Text
         ' A value of zero or less leaves the stored interval unchanged.
-        If Val(Me.txtAbgleichRest_Intervall.Text) > 0 Then My.Settings.AbgleichRestIntervall = Me.txtAbgleichRest_Intervall.Text Else Me.txtAbgleichRest_Intervall.Text = CStr(1)
+        If Val(Me.txtAbgleichRest_Intervall.Text) > 0 Then My.Settings.AbgleichRestIntervall = Me.txtAbgleichRest_Intervall.Text Else Me.txtAbgleichRest_Intervall.Text = "1"
 
         My.Settings.SendDisplay = Me.chkDisplayData.Checked
 

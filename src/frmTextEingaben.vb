@@ -47,12 +47,7 @@ Public Class frmTextEingaben
     ''' </summary>
     Private ReadOnly Property _Container_kuerzlich_Zugewiesen As Boolean
         Get
-            If ContainerUsed.GetContainerUsed(txtStellplatzZiel.Text) Then
-                Return True
-            Else
-                Return False
-            End If
-
+            Return ContainerUsed.GetContainerUsed(txtStellplatzZiel.Text)
         End Get
     End Property
 #End Region
@@ -141,7 +136,7 @@ Public Class frmTextEingaben
             End If
 
             If _Gefahrgut.GetValueOrDefault Then
-                sSQL = String.Format("{0} AND Gefahrgut = 'True'", sSQL, SQLite.clsSqLite.SqlDatum(Now))
+                sSQL = String.Format("{0} AND Gefahrgut = 'True'", sSQL)
             End If
 
 
@@ -320,15 +315,13 @@ Public Class frmTextEingaben
     ''' character is forced. With no entries, true.
     ''' </summary>
     Private Function ChildEindeutig(sSuchText As String, Suchzeichen As String) As Boolean
-        Dim bEindeutig As Boolean = True
-
         For Each sDaten As String In _Daten
             If sDaten.StartsWith(sSuchText) AndAlso sDaten.StartsWith(sSuchText & Suchzeichen) = False Then
                 Return False
             End If
         Next
 
-        Return bEindeutig
+        Return True
     End Function
 
     ''' <summary>

@@ -115,7 +115,7 @@ Public Module mdlErrorHandling
         End Try
 
         ' Blocks until the user confirms; the report is built and sent only afterwards.
-        MsgBox("Es ist ein Fehler aufgetreten: " & sourceException.Message.ToString & vbCrLf & _
+        MsgBox("Es ist ein Fehler aufgetreten: " & sourceException.Message & vbCrLf & _
                "Es wird versucht CyteNo darüber zu informieren", MsgBoxStyle.Critical)
 
         errormessage &= "User: " & Environment.UserName & vbNewLine
@@ -126,7 +126,7 @@ Public Module mdlErrorHandling
             errormessage &= "Interne Version: " & VERSIONSTRING & vbNewLine
         Catch ex As Exception
         End Try
-        errormessage &= "Message: " & sourceException.Message.ToString & vbNewLine
+        errormessage &= "Message: " & sourceException.Message & vbNewLine
         errormessage &= "Source: " & sourceException.Source & vbNewLine
         ' The division yields a Double, so 1536 bytes prints as 1.5 K, formatted with the current
         ' culture.
