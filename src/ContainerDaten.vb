@@ -63,7 +63,7 @@ Public Class ContainerDaten
 
                 ' Only the first six comma-separated entries are shown; "3,8" fills boxes 1 and 2
                 ' and leaves the rest as they are.
-                Dim meinArray() As String = .Gefahrenklasse.Split(CChar(","))
+                Dim meinArray() As String = .Gefahrenklasse.Split(","c)
                 If Not IsNothing(meinArray) Then
                     If meinArray.Count >= 1 Then
                         txtGefahrenKlasse1.Text = meinArray(0)
@@ -87,7 +87,7 @@ Public Class ContainerDaten
 
 
                 ' Same six-slot rule as the hazard classes above.
-                meinArray = .UN_Nummer.Split(CChar(","))
+                meinArray = .UN_Nummer.Split(","c)
                 If Not IsNothing(meinArray) Then
                     If meinArray.Count >= 1 Then
                         txtUNNr1.Text = meinArray(0)
