@@ -250,7 +250,7 @@ Public Class frmTextEingaben
         ' After an online load this runs on a worker thread, so the whole rebuild is sent to the
         ' UI thread.
         If flpButtons.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(AddressOf Show_Buttons))
+            flpButtons.Invoke(New MethodInvoker(AddressOf Show_Buttons))
             Exit Sub
         End If
         'Buttons entfernen
@@ -375,7 +375,7 @@ Public Class frmTextEingaben
         ' there).
         If flpButtons.InvokeRequired Then
             Dim d As New StringArgReturningVoidDelegate(AddressOf AddButton)
-            Me.Invoke(d, New Object() {sString})
+            flpButtons.Invoke(d, New Object() {sString})
         Else
             Dim oButton As New Button
 
